@@ -1,0 +1,10 @@
+Namespace Sow
+Partial Class dsRptTasks
+
+
+    Partial Public Class reqRptTasksDataTable
+
+    End Class
+
+End Class
+End Namespace

@@ -1,0 +1,51 @@
+Partial Class frmBoard
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lvBedsPlantsTypesPlanned As System.Windows.Forms.ListView
+    Friend WithEvents colBedPlantTypeLabel As System.Windows.Forms.ColumnHeader
+    Friend WithEvents colBedPlantTypeID As System.Windows.Forms.ColumnHeader
+    Friend WithEvents colSeasonM1 As ColumnHeader
+    Friend WithEvents colSeasonM2 As ColumnHeader
+    Friend WithEvents ToolStripSeparator15 As ToolStripSeparator
+    Friend WithEvents ToolStrip8 As ToolStrip
+    Friend WithEvents ToolStripLabel5 As ToolStripLabel
+    Friend WithEvents ToolStripSeparator17 As ToolStripSeparator
+    Friend WithEvents butLVCult_addLine As ToolStripButton
+    Friend WithEvents butLVCult_removeLine As ToolStripButton
+    Friend WithEvents butLVCult_moveUp As ToolStripButton
+    Friend WithEvents butLVCult_moveDown As ToolStripButton
+    Friend WithEvents sepAddPlant As ToolStripSeparator
+    Friend WithEvents butAddPlant As ToolStripButton
+    Friend WithEvents ParamétrageToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents mnuSuppliersFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSettings As ToolStripMenuItem
+    Friend WithEvents mnuDBExport As ToolStripMenuItem
+    Friend WithEvents mnuDBImport As ToolStripMenuItem
+    Friend WithEvents CorbeilleToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents mnuClimates As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuUnits As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStrip4 As System.Windows.Forms.ToolStrip
+    Friend WithEvents butRefreshStats As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip9 As System.Windows.Forms.ToolStrip
+    Friend WithEvents butUpdateBedSeasonNote As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip10 As System.Windows.Forms.ToolStrip
+    Friend WithEvents butUpdateBedLayout As System.Windows.Forms.ToolStripButton
+    Friend WithEvents sfdExportDB As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ofdImportDB As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents butEdit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuCultivationLV_addHarvest As ToolStripMenuItem
+    Friend WithEvents mnuPlantsClasses As ToolStripMenuItem
+    Friend WithEvents lblCurrentBedLabel As ToolStripLabel
+    Friend WithEvents ToolStripSeparator19 As ToolStripSeparator
+    Friend WithEvents lblNote As ToolStripStatusLabel
+    Friend WithEvents tslLocalInfo As ToolStripStatusLabel
+    Friend WithEvents mnuDisplayBedLabel As ToolStripMenuItem
+    Friend WithEvents mnuDisplayPlannedOptions As ToolStripMenuItem
+    Friend WithEvents mnuDisplayPlannedOptionsStatus As ToolStripMenuItem
+    Friend WithEvents ttHelper As ToolTip
+    Friend WithEvents mnuListsContentLV_copyToSelectedBed As ToolStripMenuItem
+    Friend WithEvents mnuListsContentLV_moveToSelectedBed As ToolStripMenuItem
+End Class

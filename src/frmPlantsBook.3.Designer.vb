@@ -1,0 +1,56 @@
+Partial Class frmPlantsBook
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabPage8 As TabPage
+    Friend WithEvents TabPage9 As TabPage
+    Friend WithEvents lblConversionToWeight_2 As Label
+    Friend WithEvents txtConversionToWeight As TextBox
+    Friend WithEvents lblConversionToWeight_1 As Label
+    Friend WithEvents PictureBox2 As PictureBox
+    Friend WithEvents TabPage3 As TabPage
+    Friend WithEvents ToolStrip3 As ToolStrip
+    Friend WithEvents ToolStripLabel3 As ToolStripLabel
+    Friend WithEvents cbNegativeAssociationAdd As ToolStripComboBox
+    Friend WithEvents butNegativeAssociationAdd As ToolStripButton
+    Friend WithEvents butNegativeAssociationDelete As ToolStripButton
+    Friend WithEvents ToolStrip2 As ToolStrip
+    Friend WithEvents ToolStripLabel2 As ToolStripLabel
+    Friend WithEvents cbPositiveAssociationAdd As ToolStripComboBox
+    Friend WithEvents butPositiveAssociationAdd As ToolStripButton
+    Friend WithEvents butPositiveAssociationDelete As ToolStripButton
+    Friend WithEvents Label7 As Label
+    Friend WithEvents lvNegativeAssociation As ListView
+    Friend WithEvents colNegativeLabel As ColumnHeader
+    Friend WithEvents colNegativeAssociationID As ColumnHeader
+    Friend WithEvents lvPositiveAssociation As ListView
+    Friend WithEvents colPositiveLabel As ColumnHeader
+    Friend WithEvents colPositiveAssociationID As ColumnHeader
+    Friend WithEvents miniToolStrip As ToolStrip
+    Friend WithEvents tvLists As TreeView
+    Friend WithEvents ToolStrip4 As ToolStrip
+    Friend WithEvents butAddList As ToolStripLabel
+    Friend WithEvents butDeleteList As ToolStripButton
+    Friend WithEvents butRenameList As ToolStripButton
+    Friend WithEvents butRemoveItem As ToolStripButton
+    Friend WithEvents lvHistory As ListView
+    Friend WithEvents colHistSeason As ColumnHeader
+    Friend WithEvents colHistPlant As ColumnHeader
+    Friend WithEvents colHistLocation As ColumnHeader
+    Friend WithEvents colHistHarvest As ColumnHeader
+    Friend WithEvents PictureBox3 As PictureBox
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents pbSoldOut As PictureBox
+    Friend WithEvents pbSowed As PictureBox
+    Friend WithEvents pbInstock As PictureBox
+    Friend WithEvents ofdImportPicture As OpenFileDialog
+    Friend WithEvents AffichageToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents mnuPlantsUnselectedInGrey As ToolStripMenuItem
+    Friend WithEvents ToolStrip5 As ToolStrip
+    Friend WithEvents butSave As ToolStripButton
+    Friend WithEvents mnuShowInStockOnly As ToolStripMenuItem
+    Friend WithEvents ttHelper As ToolTip
+    Friend WithEvents tslWarningSave_info As ToolStripLabel
+    Friend WithEvents sepArchived As ToolStripSeparator
+    Friend WithEvents butArchived As ToolStripButton
+    Friend WithEvents mnuShowNotArchivedOnly As ToolStripMenuItem
+End Class
