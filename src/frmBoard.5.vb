@@ -80,10 +80,8 @@ Partial Public Class frmBoard
                     ' The group Tag holds the bed ID. Partial refresh and the bed and cell
                     ' highlighting all compare against it.
                     newListViewGroup.Tag = ReaderBeds.GetValue("fBedID")
-                    newListViewGroup.Footer = " "
 
                     ' Affiche la ligne de séparation en gras si c'est la planche sélectionnée
-                    newListViewGroup.TitleImageIndex = 1
                     If selectedBed IsNot Nothing Then
                         ' The selected bed's group is remembered so it can be scrolled into view
                         ' when no cultivation is to be selected.
@@ -268,7 +266,6 @@ Partial Public Class frmBoard
 
                         Next
                         If strPlantTypes <> "" Then
-                            newListViewGroup.Subtitle = strPlantTypes
                         End If
 
                     End If

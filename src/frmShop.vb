@@ -40,7 +40,7 @@ Public Class frmShop
             If IsSelectedValueValid(Me.cbSupplier.ComboBox.SelectedValue) = True Then
                 ' A supplier value of 0 adds no supplier condition, so every supplier is listed.
                 If Me.cbSupplier.ComboBox.SelectedValue <> 0 Then
-                    whereClause &= " AND tblPlants.fSupplierID=" & Me.cbSupplier.ComboBox.SelectedValue
+                    whereClause &= " AND fSupplierID=" & Me.cbSupplier.ComboBox.SelectedValue
                 End If
             End If
 

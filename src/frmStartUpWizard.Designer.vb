@@ -173,7 +173,6 @@ Partial Class frmStartUpWizard
         '
         Me.txtLicenceKey.Location = New System.Drawing.Point(240, 254)
         Me.txtLicenceKey.Name = "txtLicenceKey"
-        Me.txtLicenceKey.PlaceholderText = "Coller ici le code reçu par email"
         Me.txtLicenceKey.Size = New System.Drawing.Size(325, 23)
         Me.txtLicenceKey.TabIndex = 13
         '

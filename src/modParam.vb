@@ -5,6 +5,14 @@ Module modParam
 
     Public minimalDBVersion As Integer = 1
 
+    'Suffix of the label columns (fLabel_fr)
+    Public langFR As String = "fr"
+
+    'Bed types: a regular bed is drawn as a rectangle, any other type as an ellipse
+    Public Enum bedType
+        Regular = 1
+    End Enum
+
     'Default values for bed
     Public defaultNewBedWidth As Decimal = 100
     Public defaultNewBedLength As Decimal = 100
