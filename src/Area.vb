@@ -401,7 +401,7 @@ Public Class Area
                         ' Any failure to load the plant type image, such as a missing file, falls
                         ' back to the built-in not-found pictogram.
                         Try
-                            bmpImage = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\PlantsTypes\" & currentCultivationImageTemplate & "\" & iPlantType & ".png")
+                            bmpImage = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & currentCultivationImageTemplate & "/" & iPlantType & ".png")
                         Catch ex As Exception
                             'Replace with default Not Found Pictogram
                             bmpImage = My.Resources.unfound.ToBitmap

@@ -833,7 +833,7 @@ Public Class Bed
                             Try
                                 Dim intPlantTypeID As Integer = getFieldValue("tblPlants", "fPlantID", objCultivation.PlantID, "fPlantTypeID")
                                 objImage =
-                                Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Images\PlantsTypes\" & currentCultivationImageTemplate & "\" & intPlantTypeID & ".png")
+                                Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & currentCultivationImageTemplate & "/" & intPlantTypeID & ".png")
 
                                 Dim objNewBoxHelper As New BoxHelper
                                 With objNewBoxHelper
@@ -925,7 +925,7 @@ Public Class Bed
                     colBoxHelpers.Add(objNewBoxHelper)
 
                     objImage =
-                    Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Images\PlantsTypes\" & currentCultivationImageTemplate & "\Common\attention.png")
+                    Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & currentCultivationImageTemplate & "/Common/attention.png")
                 Catch Exception As Exception
                     objImage = My.Resources.unfound.ToBitmap
                 End Try
@@ -962,7 +962,7 @@ Public Class Bed
                         Try
                             Dim intPlantTypeID As Integer = getFieldValue("tblPlants", "fPlantID", objCultivation.PlantID, "fPlantTypeID")
                             objImage =
-                                Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\Images\PlantsTypes\" & currentCultivationImageTemplate & "\" & intPlantTypeID & ".png")
+                                Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & currentCultivationImageTemplate & "/" & intPlantTypeID & ".png")
 
                             Dim objNewBoxHelper As New BoxHelper
                             With objNewBoxHelper

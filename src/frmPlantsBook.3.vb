@@ -116,8 +116,8 @@ Partial Public Class frmPlantsBook
                         pbPlantType.Image.Dispose()
                         ilPlantsTypes.Dispose()
                         GC.Collect()
-                        Dim sourcePath As String = My.Application.Info.DirectoryPath & "\Images\PlantsTypes\" & currentCultivationImageTemplate & "\common\plant.png"
-                        Dim destinationPath As String = My.Application.Info.DirectoryPath & "\Images\PlantsTypes\" & currentCultivationImageTemplate & "\" & newID & ".png"
+                        Dim sourcePath As String = My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & currentCultivationImageTemplate & "/Common/plant.png"
+                        Dim destinationPath As String = My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & currentCultivationImageTemplate & "/" & newID & ".png"
                         ' Overwrite is on, so an existing icon with the new ID's name is replaced.
                         File.Copy(sourcePath, destinationPath, True)
                     Catch ex As Exception

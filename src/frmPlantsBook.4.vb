@@ -390,8 +390,8 @@ Partial Public Class frmPlantsBook
                                     ilPlantsTypes.Dispose()
                                     GC.Collect()
                                     ' Example: with ID 12 the path is <app
-                                    ' folder>\Images\PlantsTypes\<currentCultivationImageTemplate>\12.png.
-                                    Dim fileName As String = My.Application.Info.DirectoryPath & "\Images\PlantsTypes\" & currentCultivationImageTemplate & "\" & Me.txtID.Text & ".png"
+                                    ' folder>/Images/PlantsTypes/<currentCultivationImageTemplate>/12.png.
+                                    Dim fileName As String = My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & currentCultivationImageTemplate & "/" & Me.txtID.Text & ".png"
                                     If IO.File.Exists(fileName) Then
                                         Try
                                             Kill(fileName)

@@ -475,7 +475,7 @@ Partial Public Class frmPlantsBook
 
 
                                 ' Copy file
-                                Dim vDestinationFile As String = My.Application.Info.DirectoryPath & "\Images\PlantsTypes\" & modParam.currentCultivationImageTemplate & "\" & txtID.Text & ".png"
+                                Dim vDestinationFile As String = My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & modParam.currentCultivationImageTemplate & "/" & txtID.Text & ".png"
                                 System.IO.File.Copy(vFullPathFilename, vDestinationFile, True)
 
                             Catch ex As Exception
@@ -520,7 +520,7 @@ Partial Public Class frmPlantsBook
         If pPlantTypeID = -1 Then pPlantTypeID = txtID.Text
 
         Try
-            pbPlantType.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\PlantsTypes\" & modParam.currentCultivationImageTemplate & "\" & pPlantTypeID & ".png")
+            pbPlantType.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & modParam.currentCultivationImageTemplate & "/" & pPlantTypeID & ".png")
         Catch ex As Exception
             ' A missing or unreadable file shows the "unfound" resource instead of raising an
             ' error.

@@ -69,15 +69,15 @@ Module modParam
     Public currentCulture As Globalization.CultureInfo = Globalization.CultureInfo.CurrentCulture
 
     'Default DB param
-    Public dbPath As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "Sunny sky\Sow\")
+    Public dbPath As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "Sunny sky/Sow/")
     ''' <summary>
     ''' dbName is appended directly to dbPath, which is why dbPath ends with a separator.
     ''' </summary>
     Public dbName As String = "MyGardens.mdb"
     ''' <summary>
-    ''' Ends with "\" because the empty database name is concatenated straight onto it.
+    ''' Ends with "/" because the empty database name is concatenated straight onto it.
     ''' </summary>
-    Public dbEmptyPath As String = My.Application.Info.DirectoryPath & "\Data\"
+    Public dbEmptyPath As String = My.Application.Info.DirectoryPath & "/Data/"
     ''' <summary>
     ''' Gives "empty_MyGardens.mdb" for the default dbName.
     ''' </summary>

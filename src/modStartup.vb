@@ -33,7 +33,7 @@ Module modStartup
 
                 ' Files are named by plant type ID inside the template folder, so ID 3 loads
                 ' 3.png. Any missing file falls back to the unfound resource.
-                bmp = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\PlantsTypes\" & currentCultivationImageTemplate & "\" & imageKey & ".png")
+                bmp = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & currentCultivationImageTemplate & "/" & imageKey & ".png")
 
             Catch ex As Exception
 
@@ -47,25 +47,25 @@ Module modStartup
         Next
 
         ' These fixed images have no fallback, so a missing Common file throws out of this Sub.
-        bmp = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\PlantsTypes\" & currentCultivationImageTemplate & "\Common\book.png")
+        bmp = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & currentCultivationImageTemplate & "/Common/book.png")
         ilPlantsTypes.Images.Add("book", bmp)
 
-        bmp = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\PlantsTypes\" & currentCultivationImageTemplate & "\Common\folder.png")
+        bmp = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & currentCultivationImageTemplate & "/Common/folder.png")
         ilPlantsTypes.Images.Add("folder", bmp)
 
-        bmp = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\PlantsTypes\" & currentCultivationImageTemplate & "\Common\shop.png")
+        bmp = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & currentCultivationImageTemplate & "/Common/shop.png")
         ilPlantsTypes.Images.Add("shop", bmp)
 
-        bmp = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\PlantsTypes\" & currentCultivationImageTemplate & "\Common\plant.png")
+        bmp = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & currentCultivationImageTemplate & "/Common/plant.png")
         ilPlantsTypes.Images.Add("plant", bmp)
 
-        bmp = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\PlantsTypes\" & currentCultivationImageTemplate & "\Common\list.png")
+        bmp = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & currentCultivationImageTemplate & "/Common/list.png")
         ilPlantsTypes.Images.Add("list", bmp)
 
-        bmp = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\PlantsTypes\" & currentCultivationImageTemplate & "\Common\good.png")
+        bmp = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & currentCultivationImageTemplate & "/Common/good.png")
         ilPlantsTypes.Images.Add("good", bmp)
 
-        bmp = Image.FromFile(My.Application.Info.DirectoryPath & "\Images\PlantsTypes\" & currentCultivationImageTemplate & "\Common\favorite.png")
+        bmp = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & currentCultivationImageTemplate & "/Common/favorite.png")
         ilPlantsTypes.Images.Add("favorite", bmp)
 
     End Sub
