@@ -125,6 +125,7 @@ Public Class frmStartUpWizard
             cbClimate.Focus()
             Exit Sub
         End If
+        currentClimateID = cbClimate.SelectedValue
 
         ' Check garden name
         If txtGardenName.Text = "" Then

@@ -333,7 +333,7 @@ Module modCommonFunctions
         If My.Computer.Network.IsAvailable = True Then
             ' Every failure path shows a message and returns "#ERROR", so callers must compare the
             ' result against that text.
-            If My.Computer.Network.[Ping]("www.appserver.example") Then
+            If My.Computer.Network.[Ping](My.Settings.serverPingHost) Then
                 Dim webClient As New System.Net.WebClient
 
                 Try

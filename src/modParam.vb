@@ -88,7 +88,7 @@ Module modParam
     Public localDBConnectionString As String
 
     'Default Servers links
-    Public serverUsersURL As String = "https://www.garnorel.example/sow_users/"
+    Public serverUsersURL As String = My.Settings.serverUsersURL
 
     Public appLabelVersion As String = "Version beta 0.1"
 

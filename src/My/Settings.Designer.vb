@@ -235,6 +235,24 @@ Namespace My
                 Me("frmPlantsBook_mnuShowNotArchivedOnly_Checked") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://www.garnorel.example/sow_users/")>  _
+        Public ReadOnly Property serverUsersURL() As String
+            Get
+                Return CType(Me("serverUsersURL"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("www.appserver.example")>  _
+        Public ReadOnly Property serverPingHost() As String
+            Get
+                Return CType(Me("serverPingHost"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
