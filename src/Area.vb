@@ -262,11 +262,11 @@ Public Class Area
         formatDistance = New StringFormat
 
         ' The label font scales with the zoom: 24 points at ratio 1 and 12 at ratio 0.5, capped at
-        ' maxGraphicsFontSize.
+        ' maxGraphicsFontSize, and never below 1 point.
         If Math.Floor(24 * decRatio) > maxGraphicsFontSize Then
             intFontSize = maxGraphicsFontSize
         Else
-            intFontSize = Math.Floor(24 * decRatio)
+            intFontSize = Math.Max(1, Math.Floor(24 * decRatio))
         End If
 
         fntLabel = New Font(SystemFonts.DefaultFont.Name, intFontSize)

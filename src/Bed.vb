@@ -637,11 +637,11 @@ Public Class Bed
         Dim intCellNumber As Integer = 1
         Dim intFontSize As Integer
         ' Font size is 12 × ratio rounded down and capped at maxGraphicsFontSize, so 0.5 gives 6.
-        ' A ratio below 1/12 gives size 0, which Font rejects.
+        ' A ratio below 1/12 still gets 1 point, since Font rejects size 0.
         If Math.Floor(12 * decRatio) > maxGraphicsFontSize Then
             intFontSize = maxGraphicsFontSize
         Else
-            intFontSize = Math.Floor(12 * decRatio)
+            intFontSize = Math.Max(1, Math.Floor(12 * decRatio))
         End If
         Dim fntCellNumber = New Font(SystemFonts.DefaultFont.Name, intFontSize)
         Dim brsCellNumber = New SolidBrush(Color.MediumPurple)
@@ -1082,7 +1082,7 @@ Public Class Bed
 
         If executeQuery("Mise à jour numéro d'emplacement", "UPDATE tblCultivations SET fLocationNumber=" & pNewLocation & " WHERE fCultivationID=" & pCultivationID & ";", Nothing) Then
             'Update all other cultivation with a location number of (pIncrement) higher than the new numero with this one
-            If executeQuery("Mise à jour numéro d'emplacement", "UPDATE tblCultivations SET fLocationNumber=fLocationNumber-" & pIncrement & " WHERE fBedID=" & ID & " AND fLocationNumber=" & pNewLocation & " AND fCultivationID<>" & pCultivationID & ";", Nothing) Then
+            If executeQuery("Mise à jour numéro d'emplacement", "UPDATE tblCultivations SET fLocationNumber=fLocationNumber-" & pIncrement & " WHERE fBedID=" & ID & " AND fSeasonID=" & currentSeasonID & " AND fLocationNumber=" & pNewLocation & " AND fCultivationID<>" & pCultivationID & ";", Nothing) Then
                 SetLayout(currentSeasonID)
                 Return True
             End If
@@ -1138,10 +1138,10 @@ Public Class Bed
 
                     intEstimatedRowsCount = pQuantity
 
-                    ' Plants per row times rows. Example: a selectedBed Width of 120 with spacing
+                    ' Plants per row times rows. Example: a bed Width of 120 with spacing
                     ' 30 and 2 rows gives 8. A spacing of 0 makes the division infinite, and the
                     ' Integer assignment throws.
-                    intQuantity = Math.Floor(selectedBed.Width / intSpaceBetweenPlants) * intEstimatedRowsCount
+                    intQuantity = Math.Floor(Width / intSpaceBetweenPlants) * intEstimatedRowsCount
                     intBackup = Math.Ceiling(intQuantity * cultivationBackupPercentage)
                     ' A vertical bed layout stores sowing layout 2 and a horizontal one stores 1.
                     ' MoveCultivation keeps the same mapping.
@@ -1158,7 +1158,7 @@ Public Class Bed
 
                     intEstimatedRowsCount = pQuantity
 
-                    intQuantity = Math.Floor(selectedBed.Length / intSpaceBetweenPlants) * pQuantity
+                    intQuantity = Math.Floor(Length / intSpaceBetweenPlants) * pQuantity
                     intBackup = Math.Ceiling(intQuantity * cultivationBackupPercentage)
                     strInsertingQuery = "INSERT INTO tblCultivations(fCultivationID, fCultivationStatusID, fPlantID, fBedID, fLocationNumber, fSeasonID, fTimelineID, fQuantity, fBackup, fRowsCount, fSpaceBetweenRows, fSpaceBetweenPlants, fSowingLayoutID) " _
                         & " VALUES(" & intNexID & ", " & intCultivationStatusID & ", " & pPlantID & ", " & ID & ", " & intNewLocationNumber & ", " & currentSeasonID & ", " & intDuplicatedTimelineID & ", " & intQuantity & ", " & intBackup & ", " & intEstimatedRowsCount & ", " & intSpaceBetweenRows & ", " & intSpaceBetweenPlants & ", 1);"
@@ -1308,9 +1308,9 @@ Public Class Bed
 
                         intEstimatedRowsCount = pRowsCount
 
-                        ' Same count as AddCultivation: selectedBed Width divided by plant
+                        ' Same count as AddCultivation: the bed Width divided by plant
                         ' spacing, rounded down, times rows.
-                        intQuantity = Math.Floor(selectedBed.Width / intSpaceBetweenPlants) * intEstimatedRowsCount
+                        intQuantity = Math.Floor(Width / intSpaceBetweenPlants) * intEstimatedRowsCount
                         intBackup = Math.Ceiling(intQuantity * cultivationBackupPercentage)
                     Else
                         intNewLocationNumber = pNewLocation
@@ -1334,7 +1334,7 @@ Public Class Bed
 
                         intEstimatedRowsCount = pRowsCount
 
-                        intQuantity = Math.Floor(selectedBed.Length / intSpaceBetweenPlants) * intEstimatedRowsCount
+                        intQuantity = Math.Floor(Length / intSpaceBetweenPlants) * intEstimatedRowsCount
                         intBackup = Math.Ceiling(intQuantity * cultivationBackupPercentage)
                     Else
                         intNewLocationNumber = pNewLocation

@@ -158,17 +158,17 @@ Public Class frmAreaDesign
         If newBedDrawingInProgress Then
 
             'Vérification des valeurs de Longueur/largeur
-            If Not IsNumeric(txtLength.Text) Then txtLength.Text = defaultNewBedLength
+            If Not IsNumeric(txtLength.Text) Then txtLength.Text = defaultNewBedLength / 100
             ' A non-numeric or non-positive length falls back to the default before it is used for
             ' the shadow.
             If CDec(txtLength.Text) <= 0 Then
-                txtLength.Text = defaultNewBedLength
+                txtLength.Text = defaultNewBedLength / 100
             End If
             Dim tempLength As Integer = (CDbl(txtLength.Text) * 100)
 
-            If Not IsNumeric(txtWidth.Text) Then txtWidth.Text = defaultNewBedWidth
+            If Not IsNumeric(txtWidth.Text) Then txtWidth.Text = defaultNewBedWidth / 100
             If CDec(txtWidth.Text) = 0 Then
-                txtWidth.Text = defaultNewBedWidth
+                txtWidth.Text = defaultNewBedWidth / 100
             End If
             Dim tempWidth As Integer = (CDbl(txtWidth.Text) * 100)
 
@@ -501,6 +501,7 @@ Public Class frmAreaDesign
             If Math.Abs((e.Y - lastClickY)) < 2 Then
                 resizeBedInProgress = False
                 movingBedInProgress = False
+                resizeAreaInProgress = False
                 Exit Sub
             End If
         End If

@@ -137,9 +137,8 @@ Partial Public Class frmBoard
         If sfdExportDB.ShowDialog = DialogResult.OK Then
             Dim strChosenPath As String = sfdExportDB.FileName
             Try
-                ' Without the overwrite flag this throws if the target file already exists; the
-                ' Catch shows that as an export failure.
-                System.IO.File.Copy(strDBSourcePath, strChosenPath)
+                ' The save dialog has already asked whether to replace an existing file.
+                System.IO.File.Copy(strDBSourcePath, strChosenPath, True)
                 MsgBox("Copie effectuée", MsgBoxStyle.Information)
             Catch ex As Exception
                 MsgBox("Impossible d'exporter la base de données : " & ex.Message, MsgBoxStyle.ApplicationModal)

@@ -219,6 +219,11 @@ Partial Public Class frmBoard
                 ' note and the row and column counts stay unset.
                 executeQuery("Ajout des informations d'une planche pour la saison", "INSERT INTO tblSeasonsBeds(fSeasonID, fBedID, fCultivationLayoutID, fPlannedOption) VALUES(" & currentSeasonID & ", " & selectedBed.ID & ", " & defaultCultivationLayoutID & ", 0);", Nothing)
                 cbCultivationsLayouts.SelectedValue = defaultCultivationLayoutID
+                txtSeasonBedNote.Text = ""
+                txtLayoutColCount.Text = ""
+                txtLayoutRowsCount.Text = ""
+                rbNoPlanification.Checked = True
+                cbGroupPlanned.SelectedIndex = -1
             End If
             ' The reader is closed before the connection is disposed.
             r.Close()

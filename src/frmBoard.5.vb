@@ -108,7 +108,7 @@ Partial Public Class frmBoard
                             If pRefreshOnlyBedID.Contains(g.Tag) And g.Tag = newListViewGroup.Tag Then
 
                                 ' Suppression des items du listview liés à ce groupe
-                                For Each anItem As ListViewItem In lvCultivations.Items
+                                For Each anItem As ListViewItem In lvCultivations.Items.Cast(Of ListViewItem).ToList()
                                     If anItem.Group.Tag = newListViewGroup.Tag Then anItem.Remove()
                                 Next
 
@@ -159,7 +159,7 @@ Partial Public Class frmBoard
                             .Group = newListViewGroup
 
                             'Color selected bed items
-                            If newListViewGroup.Tag = selectedBed.ID Then
+                            If selectedBed IsNot Nothing AndAlso newListViewGroup.Tag = selectedBed.ID Then
                                 .BackColor = Color.AliceBlue
                             End If
 

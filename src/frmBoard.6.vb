@@ -312,7 +312,6 @@ Partial Public Class frmBoard
                 lFrmTimeline.lblNote.Text = "Modification culture"
                 lFrmTimeline.txtQuantity.Text = lReader.GetValue("fQuantity")
                 lFrmTimeline.txtBackup.Text = lReader.GetValue("fBackup")
-                lFrmTimeline.cbStatus.SelectedValue = lReader.GetValue("fCultivationStatusID")
                 lFrmTimeline.txtSpaceBetweenPlants.Text = lReader.GetValue("fSpaceBetweenPlants")
                 lFrmTimeline.txtSpaceBetweenRows.Text = lReader.GetValue("fSpaceBetweenRows")
                 lFrmTimeline.txtTimelineID.Text = lReader.GetValue("fTimelineID")
@@ -323,6 +322,8 @@ Partial Public Class frmBoard
 
                 lFrmTimeline.formSender = Me
                 lFrmTimeline.Show()
+                ' The status combo is filled when the form loads.
+                lFrmTimeline.cbStatus.SelectedValue = lReader.GetValue("fCultivationStatusID")
 
                 ' Receives the text set from fTimelineID above.
                 lFrmTimeline.loadTimeline(lFrmTimeline.txtTimelineID.Text)

@@ -310,7 +310,7 @@ Partial Public Class frmBoard
                If Not lEffectedBeds.Contains(lvCultivations.SelectedItems(i).Group.Tag) Then lEffectedBeds.Add(lvCultivations.SelectedItems(i).Group.Tag)
                Dim lCultivationID As Integer = lvCultivations.SelectedItems(i).SubItems(31).Text
                Dim lNumber As Integer = 1
-               If IsNumeric(l.SubItems(0).Text) Then lNumber = l.SubItems(1).Text
+               If IsNumeric(l.SubItems(1).Text) Then lNumber = l.SubItems(1).Text
                ' KeyState here lacks the mouse-button bit (1) because the button is already
                ' released: 8 is Ctrl (copy, insert), 32 is Alt (move, superpose onto the hovered
                ' slot), 40 is Ctrl+Alt (copy, superpose), anything else is a move with insert.
@@ -335,7 +335,7 @@ Partial Public Class frmBoard
                Dim lPlantID As Integer = lvListContent.SelectedItems(i).SubItems(29).Text
                Dim lTimelineID As Integer = lvListContent.SelectedItems(i).SubItems(30).Text
                Dim lNumber As Integer = 1
-               If IsNumeric(l.SubItems(0).Text) Then lNumber = l.SubItems(1).Text
+               If IsNumeric(l.SubItems(1).Text) Then lNumber = l.SubItems(1).Text
 
                'alors copy ou bien ALT+copy
                If Not e.KeyState = 32 And Not e.KeyState = 40 Then

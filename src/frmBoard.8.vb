@@ -178,6 +178,8 @@ Partial Public Class frmBoard
 
         For Each vItem As ListViewItem In lvCultivations.Items
 
+            ' The placeholder row of an empty bed has no plant type.
+            If vItem.SubItems.Count <= 34 Then Continue For
             vItemPlantTypeID = vItem.SubItems(34).Text
 
             ' The pair is looked up in both orders, so tblAssociations needs only one row per

@@ -146,7 +146,7 @@ Partial Public Class frmBoard
                     'Sélectionne le nouveau jardin
                     currentGardenID = newID
                     clearForm()
-                    fillComboBoxWithDB(cbGarden.ComboBox, "tblGardens", "fGardenID", "fLabel", newID, "", "")
+                    fillComboBoxWithDB(cbGarden.ComboBox, "tblGardens", "fGardenID", "fLabel", newID, "fArchived<>True", "")
                     Me.butAddGarden.Tag = "BLINK_STOP"
                     Call showNote("Hide", "")
                 End If
@@ -276,7 +276,7 @@ Partial Public Class frmBoard
                     Dim query As String = "UPDATE tblGardens SET fLabel=? WHERE fGardenID=" & currentID & ";"
                     If executeQuery("Mise à jour groupe", query, New List(Of Object) From {name}) = True Then
                         'I have to reload the combobox with the new data.
-                        fillComboBoxWithDB(cbGarden.ComboBox, "tblGardens", "fGardenID", "fLabel", currentID, "", "")
+                        fillComboBoxWithDB(cbGarden.ComboBox, "tblGardens", "fGardenID", "fLabel", currentID, "fArchived<>True", "")
                     End If
                 End If
             End If

@@ -50,6 +50,7 @@ Public Class frmEditTable
 
     Private Sub drawControls()
         txtLabel.Tag = pField_Label_Name
+        lblLabel.Text = pField_Label_Text
         ' The label box comes first in the list, and each box's Tag holds its column name for
         ' showData and the UPDATE.
         listStringFieldsToUpdate.Add(txtLabel)

@@ -98,8 +98,9 @@ Public Class frmGroups
 
     End Sub
 
-    Private Sub cbGroup_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cbGroup_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbGroup.SelectedIndexChanged
         refreshGroupListView()
+        refreshListColors()
     End Sub
 
     Private Sub lvPlantsTypes_DoubleClick(sender As Object, e As EventArgs) Handles lvPlantsTypes.DoubleClick

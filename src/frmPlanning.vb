@@ -37,7 +37,7 @@ Public Class frmPlanning
         Dim fortnightNumber As Integer = getCurrentFortnightNumber()
         ' Compared with Now.Year below to decide whether past and current fortnight highlighting
         ' applies.
-        Dim selectedSeasonYear As Integer = getFieldValue("tblSeasons", "fSeasonID", currentSeasonID, "fYear")
+        Dim selectedSeasonYear As Integer = getFieldValue("tblSeasons", "fSeasonID", cbSeason.ComboBox.SelectedValue, "fYear")
 
 
         Using cn As New OleDbConnection(localDBConnectionString)
@@ -182,7 +182,7 @@ Public Class frmPlanning
 
         fillComboBoxWithDB(cbSeason.ComboBox, "tblSeasons", "fSeasonID", "fLabel", currentSeasonID, "", "")
         fillComboBoxWithDB(cbArea.ComboBox, "reqAreasWithAllItems", "fAreaID", "fLabel", showAreaID, "fGardenID=" & currentGardenID & " OR fGardenID=0", "")
-        If IsSelectedValueValid(cbArea.ComboBox) = True Then
+        If IsSelectedValueValid(cbArea.ComboBox.SelectedValue) = True Then
             fillComboBoxWithDB(cbBed.ComboBox, "reqBedsWithAllItems", "fBedID", "fLabel", showBedID, "fAreaID=" & cbArea.ComboBox.SelectedValue & " OR fAreaID=0", "")
         End If
 
@@ -206,11 +206,11 @@ Public Class frmPlanning
         frmtask.formSender = Me
         frmtask.Show()
         ' The combo boxes are set after Show.
-        If IsSelectedValueValid(cbArea.ComboBox) = True Then
+        If IsSelectedValueValid(cbArea.ComboBox.SelectedValue) = True Then
             frmtask.cbArea.SelectedValue = cbArea.ComboBox.SelectedValue
         End If
 
-        If IsSelectedValueValid(cbBed.ComboBox) = True Then
+        If IsSelectedValueValid(cbBed.ComboBox.SelectedValue) = True Then
             frmtask.cbBed.SelectedValue = cbBed.ComboBox.SelectedValue
         End If
 
@@ -423,11 +423,11 @@ Public Class frmPlanning
         frmtask.dtpDate.Value = selectedDate
         frmtask.formSender = Me
         frmtask.Show()
-        If IsSelectedValueValid(cbArea.ComboBox) = True Then
+        If IsSelectedValueValid(cbArea.ComboBox.SelectedValue) = True Then
             frmtask.cbArea.SelectedValue = cbArea.ComboBox.SelectedValue
         End If
 
-        If IsSelectedValueValid(cbBed.ComboBox) = True Then
+        If IsSelectedValueValid(cbBed.ComboBox.SelectedValue) = True Then
             frmtask.cbBed.SelectedValue = cbBed.ComboBox.SelectedValue
         End If
 

@@ -4,7 +4,7 @@ Partial Public Class frmPlantsBook
     Inherits System.Windows.Forms.Form
     ' Display a "plants book" as a tree view containing all Plants and Plants types
 
-    Private Sub frmPlantsBook_Load(sender As Object, e As EventArgs)
+    Private Sub frmPlantsBook_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
         ' Restore UI settings
@@ -222,15 +222,20 @@ Partial Public Class frmPlantsBook
                     ' A new supplier node is created only when the supplier ID changes from the
                     ' previous row. This relies on the ORDER BY keeping each supplier's rows
                     ' together.
-                    If myReader.GetValue("fSupplierID") <> supplierID Then
+                    ' A species with no variety has no supplier: it is listed under supplier 0.
+                    Dim rowSupplierID As Integer = If(IsDBNull(myReader.GetValue("fSupplierID")), 0, myReader.GetValue("fSupplierID"))
+                    If rowSupplierID <> supplierID Then
                         supplierNode = New TreeNode()
-                        supplierNode.Text = myReader.GetValue("fSupplierLabel")
-                        supplierNode.Tag = "S" & myReader.GetValue("fSupplierID")
+                        supplierNode.Text = myReader.GetValue("fSupplierLabel").ToString
+                        supplierNode.Tag = "S" & rowSupplierID
                         supplierNode.ImageKey = "shop"
                         supplierNode.SelectedImageKey = "shop"
                         rootNode.Nodes.Add(supplierNode)
                         parentNode = supplierNode
-                        supplierID = myReader.GetValue("fSupplierID")
+                        supplierID = rowSupplierID
+                        ' Classes and species start again under each supplier.
+                        plantClassID = -1
+                        plantTypeID = -1
                     End If
                 End If
 

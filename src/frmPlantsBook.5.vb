@@ -542,7 +542,7 @@ Partial Public Class frmPlantsBook
         saveForm()
     End Sub
 
-    Private Sub frmPlantsBook_Closed(sender As Object, e As EventArgs)
+    Private Sub frmPlantsBook_Closed(sender As Object, e As EventArgs) Handles MyBase.Closed
 
         ' Enregistre les préférences utilisateur
         My.Settings.frmPlantsBook_mnuTreeViewSortByPlantsClasses_Checked = mnuTreeViewSortByPlantsClasses.Checked
@@ -567,7 +567,7 @@ Partial Public Class frmPlantsBook
 
     End Sub
 
-    Private Sub frmPlantsBook_Activated(sender As Object, e As EventArgs)
+    Private Sub frmPlantsBook_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
 
         refreshAddToBedControls()
 

@@ -161,7 +161,7 @@ Public Class frmTimeline
                 ' The fTimelineID<> clause keeps the edited timeline from counting as its own
                 ' duplicate. For a new timeline the ID is -1 and excludes nothing.
                 If getRowsCount("tblTimelines", "fClimateID=" & cbClimate.SelectedValue & " AND fAreaTypeID=" & cbAreaType.SelectedValue & " AND fSeedingProcessID=" & cbSeedingProcess.SelectedValue & " AND fPlantID=" & txtID.Text &
-                                " AND fTimelineID<>" & txtTimelineID.Text & "") > 0 Then
+                                " AND fTemplate=True AND fTimelineID<>" & txtTimelineID.Text & "") > 0 Then
 
                     If MsgBox("Un calendrier avec cette configuration existe déjà pour cette variété. Souhaitez-vous tout de même ajouter un second calendrier du même type?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) <> vbYes Then
 
@@ -243,7 +243,7 @@ Public Class frmTimeline
                 selectedBed.SetLayout(currentSeasonID, -1)
                 selectedBed.Populate(currentSeasonID, False, False)
                 selectedBed.UpdateCultivationsProperties()
-                myBoard.refreshCultivationsListview(New List(Of Integer) From {selectedBed.ID}, Nothing)
+                myBoard.refreshCultivationsListview(New List(Of Integer) From {txtCultivationID.Text}, Nothing)
                 myBoard.showBed(-1)
             End If
 
@@ -338,15 +338,7 @@ Public Class frmTimeline
         End If
 
         'Charger les données de base
-        Dim myPlantTypeID As Integer
-        ' For "Plant" records txtID is a plant and its type is looked up; otherwise txtID is
-        ' already the plant type. checkTimeline uses the same rule.
-        If txtRecordType.Text = "Plant" Then                                                                                       'Si l'on se trouve sur un plant
-            myPlantTypeID = getFieldValue("tblPlants", "fPlantID", txtID.Text, "fPlantTypeID")                                      'Type de plante
-        Else                                                                                                                       'Si l'on se trouve sur une variété de plante
-            myPlantTypeID = txtID.Text                                                                                             'Type de plante
-        End If
-        Dim myRecurrenceID As Integer = getFieldValue("tblPlantsTypes", "fPlantTypeID", myPlantTypeID, "fRecurrenceID")            'Identification de culture annuelle / bisannuelle
+        Dim myRecurrenceID As Integer = txtRecurrenceID.Text                                                                       'Identification de culture annuelle / bisannuelle
 
         Dim myLabel As Label = CType(sender, Label)                                                                                'Label cliqué
 
@@ -429,15 +421,7 @@ Public Class frmTimeline
     Private Function checkTimeline() As Boolean
         'Si c'est une culture vivante, s'assurer que les bonnes choses ait été ajoutés sur le calendriers
         'S'assurer que si la culture est une multi-annuelles, qu'elle ait été recensée comme mise en godets et ensuite qu'elle ait été récoltée
-        Dim plantTypeID As Integer
-
-        If txtRecordType.Text = "Plant" Then                                                                                       'Charger les données minimales
-            plantTypeID = getFieldValue("tblPlants", "fPlantID", txtID.Text, "fPlantTypeID")
-        Else
-            plantTypeID = txtID.Text
-        End If
-
-        Dim myRecurrence As Integer = getFieldValue("tblPlantsTypes", "fPlantTypeID", plantTypeID, "fRecurrenceID")
+        Dim myRecurrence As Integer = txtRecurrenceID.Text
 
         ' The consistency rules apply only to recurrence 1. Any other recurrence passes with any
         ' calendar, even an empty one.

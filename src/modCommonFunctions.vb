@@ -427,7 +427,7 @@ Module modCommonFunctions
 
     Public Sub RemoveListViewItemsByID(pListView As ListView, pIDColumnNumber As Integer, pListOfIDs As List(Of Integer), Optional addEmptyItem As String = "")
 
-        For Each lvItem As ListViewItem In pListView.Items
+        For Each lvItem As ListViewItem In pListView.Items.Cast(Of ListViewItem).ToList()
 
             For Each deleteItem As Integer In pListOfIDs
 
