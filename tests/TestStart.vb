@@ -7,6 +7,9 @@ Module TestStart
     Public Sub StartOnNewDatabase()
         dbPath = IO.Path.Combine(IO.Path.GetTempPath(), "sow-tests", Guid.NewGuid().ToString("N")) & "/"
         ilPlantsTypes.Images.Clear()
+        selectedArea = Nothing
+        selectedBed = Nothing
+        selectedCell = Nothing
         frmSplashScreen.startUp()
     End Sub
 
@@ -32,3 +35,74 @@ Module TestGarden
     End Function
 
 End Module
+
+''' <summary>
+''' Answers the message and input boxes the program opens while it is in use, in order, so that
+''' no test waits on one: a String fills an input box and confirms it, a DialogResult clicks that
+''' button. Once the answers run out, each box is cancelled. The texts shown are kept.
+''' </summary>
+Public Class DialogAnswers
+    Implements IDisposable
+
+    Public ReadOnly Shown As New List(Of String)
+    Private ReadOnly answers As Queue(Of Object)
+    Private WithEvents ticker As New Timer With {.Interval = 50, .Enabled = True}
+
+    Public Sub New(ParamArray answers() As Object)
+        Me.answers = New Queue(Of Object)(answers)
+    End Sub
+
+    Public Sub Answer(ParamArray answers() As Object)
+        For Each reply In answers
+            Me.answers.Enqueue(reply)
+        Next
+    End Sub
+
+    Private ReadOnly answered As New HashSet(Of Form)
+
+    ''' <summary>The box on top is answered once; one that an answer opens is answered on a later tick.</summary>
+    Private Sub ticker_Tick(sender As Object, e As EventArgs) Handles ticker.Tick
+        Dim box = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal)
+        If box Is Nothing OrElse Not answered.Add(box) Then Return
+        Shown.Add(String.Join(" ", box.Controls.OfType(Of Label).Select(Function(l) l.Text)) & box.Text)
+        Dim reply As Object = If(answers.Count > 0, answers.Dequeue(), DialogResult.Cancel)
+        If TypeOf reply Is Action(Of Form) Then
+            ' After this tick, so that a box the action opens gets its own tick
+            box.BeginInvoke(reply, box)
+        ElseIf TypeOf reply Is String Then
+            box.Controls.OfType(Of TextBox).Single().Text = reply
+            box.DialogResult = DialogResult.OK
+        Else
+            box.DialogResult = reply
+        End If
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ticker.Dispose()
+    End Sub
+
+End Class
+
+''' <summary>Tests of forms in use: no message or input box is left waiting.</summary>
+Public MustInherit Class FormTest
+    Implements IDisposable
+
+    Protected ReadOnly Dialogs As New DialogAnswers
+
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        Dialogs.Dispose()
+        For Each openForm In Application.OpenForms.Cast(Of Form).ToList()
+            openForm.Dispose()
+        Next
+    End Sub
+
+    ''' <summary>Raises a control's event as the user's action would, e.g. Raise(label, "Click", EventArgs.Empty).</summary>
+    Protected Shared Sub Raise(target As Control, eventName As String, args As EventArgs)
+        target.GetType().GetMethod("On" & eventName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {args})
+    End Sub
+
+    Protected Shared Function AllNodes(nodes As TreeNodeCollection) As IEnumerable(Of TreeNode)
+        Return nodes.Cast(Of TreeNode).SelectMany(Function(n) {n}.Concat(AllNodes(n.Nodes)))
+    End Function
+
+End Class

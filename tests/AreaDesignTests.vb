@@ -1,0 +1,55 @@
+Public Class AreaDesignTests
+    Inherits FormTest
+
+    Private Function OpenAreaDesign() As frmAreaDesign
+        CreateGardenWithBed()
+        Dim board As New frmBoard
+        board.Show()
+        board.butEditArea.PerformClick()
+        ' The design draws on what its first paint prepares
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of frmAreaDesign).Single()
+    End Function
+
+    Private Shared Sub Mouse(design As frmAreaDesign, eventName As String, at As Point)
+        Raise(design.drawingZone, eventName, New MouseEventArgs(MouseButtons.Left, 1, at.X, at.Y, 0))
+    End Sub
+
+    <Fact>
+    Public Sub DrawingKeepsSizesInMetresAndAClickResizesNothing()
+        Dim design = OpenAreaDesign()
+
+        ' A new bed whose length is blanked out and whose width is 0 gets the default, in metres
+        design.butNewBed.PerformClick()
+        design.txtLength.Text = ""
+        design.txtWidth.Text = "0"
+        Mouse(design, "MouseMove", New Point(10, 10))
+        Assert.Equal(1, CDec(design.txtLength.Text))
+        Assert.Equal(1, CDec(design.txtWidth.Text))
+        design.butNewBed.PerformClick()
+
+        ' A click on the area's resize box, then a release elsewhere
+        Dim zoom = selectedArea.BitmapZoomRatio
+        Dim box As New Point(CInt((600 - 8) * zoom), CInt((200 - 8) * zoom))
+        Mouse(design, "MouseDown", box)
+        Mouse(design, "MouseUp", box)
+        Mouse(design, "MouseMove", box + New Size(40, 40))
+        Mouse(design, "MouseUp", box + New Size(40, 40))
+        Assert.Equal(600, getFieldValue("tblAreas", "fAreaID", AreaID, "fLength"))
+        Assert.Equal(200, getFieldValue("tblAreas", "fAreaID", AreaID, "fWidth"))
+    End Sub
+
+    <Fact>
+    Public Sub ZoomingFarOutStillDrawsTheAreaAndItsBed()
+        Dim design = OpenAreaDesign()
+        For i = 1 To 6
+            design.butZoomOut.PerformClick()
+        Next
+        Assert.True(selectedArea.BitmapZoomRatio < 1 / 24)
+        Assert.NotNull(selectedArea.GetBitmap())
+        Dim bed = New Bed(BedID) With {.BitmapZoomRatio = 0.05D}
+        bed.SetLayout(currentSeasonID)
+        Assert.NotNull(bed.GetBitmap())
+    End Sub
+
+End Class

@@ -1,0 +1,42 @@
+Public Class CatalogueTests
+    Inherits FormTest
+
+    <Fact>
+    Public Sub CatalogueListsTheSpeciesAndSavesANewVariety()
+        CreateGardenWithBed()
+        Using book As New frmPlantsBook
+            book.Show()
+            Assert.Contains("Tomate Coeur de boeuf", AllNodes(book.tvPlants.Nodes).Select(Function(n) n.Text))
+            Assert.Equal(4, book.cbPlantType.Items.Count)
+
+            book.butNewPlant.PerformClick()
+            book.cbPlantType.SelectedValue = 2
+            book.txtLabel.Text = "Carotte de Nantes"
+            book.txtSpaceBetweenRows.Text = "25"
+            book.txtSpaceBetweenPlants.Text = "5"
+            book.butSave.PerformClick()
+        End Using
+        Assert.Empty(Dialogs.Shown)
+        Assert.Equal("Carotte de Nantes", getFieldValue("tblPlants", "fPlantID", 2, "fLabel_fr"))
+        Assert.Equal(2, getFieldValue("tblPlants", "fPlantID", 2, "fPlantTypeID"))
+    End Sub
+
+    <Fact>
+    Public Sub GroupingBySupplierPutsEachVarietyUnderItsSupplier()
+        CreateGardenWithBed()
+        executeQuery("variety", "INSERT INTO tblPlants(fPlantID, fPlantTypeID, fSupplierID, fInStock, fSpaceBetweenRows, fSpaceBetweenPlants, fLabel_fr) VALUES(2, 1, 2, False, 80, 50, 'Tomate Cerise');")
+        Using book As New frmPlantsBook
+            book.Show()
+            book.mnuTreeViewSortBySupplier.Checked = True
+            ' Species without a variety are listed too
+            book.mnuShowNotArchivedOnly.Checked = False
+            book.butSeeAll.PerformClick()
+
+            Dim supplier = AllNodes(book.tvPlants.Nodes).Single(Function(n) n.Text = "Graines du potager")
+            Assert.Equal({"Légumes-fruits", "Tomate", "Tomate Cerise"}, AllNodes(supplier.Nodes).Select(Function(n) n.Text).ToArray())
+            Assert.Contains("Laitue", AllNodes(book.tvPlants.Nodes).Select(Function(n) n.Text))
+        End Using
+        Assert.Empty(Dialogs.Shown)
+    End Sub
+
+End Class

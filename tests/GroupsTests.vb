@@ -1,0 +1,24 @@
+Public Class GroupsTests
+    Inherits FormTest
+
+    <Fact>
+    Public Sub PickingAGroupShowsItsSpeciesAndTheirAssociations()
+        StartOnNewDatabase()
+        executeQuery("groups", "INSERT INTO tblGroups(fLabel) VALUES('Fruits'), ('Racines');")
+        executeQuery("members", "INSERT INTO tblGroupsPlantsTypes(fGroupID, fPlantTypeID) VALUES(1, 1), (2, 2);")
+        Using groups As New frmGroups
+            groups.Show()
+            groups.cbGroup.ComboBox.SelectedValue = 2
+            Assert.Equal({"Carotte"}, groups.lvGroupItems.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+            Dim colour = Function(label As String) groups.lvPlantsTypes.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = label).ForeColor
+            Assert.Equal(Color.Green, colour("Laitue"))
+            Assert.Equal(Color.Black, colour("Haricot"))
+
+            groups.cbGroup.ComboBox.SelectedValue = 1
+            Assert.Equal({"Tomate"}, groups.lvGroupItems.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+            Assert.Equal(Color.Red, colour("Haricot"))
+            Assert.Equal(Color.Black, colour("Laitue"))
+        End Using
+    End Sub
+
+End Class

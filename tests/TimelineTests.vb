@@ -1,0 +1,51 @@
+Public Class TimelineTests
+    Inherits FormTest
+
+    <Fact>
+    Public Sub EditingACultivationFollowsItsOwnSpeciesAndKeepsItsStatus()
+        Dim newBed = CreateGardenWithBed()
+        ' A perennial bean variety whose ID is that of the annual carrot species
+        executeQuery("perennial", "UPDATE tblPlantsTypes SET fRecurrenceID=3 WHERE fPlantTypeID=4;")
+        executeQuery("variety", "INSERT INTO tblPlants(fPlantID, fPlantTypeID, fSupplierID, fInStock, fSpaceBetweenRows, fSpaceBetweenPlants, fLabel_fr) VALUES(2, 4, 1, False, 40, 10, 'Haricot vert');")
+        newBed.AddCultivation(1, 5, 10)
+        Dim bean As Integer = newBed.AddCultivation(2, 4, 10)
+        executeQuery("status", "UPDATE tblCultivations SET fCultivationStatusID=2 WHERE fCultivationID=" & bean & ";")
+
+        Using board As New frmBoard
+            board.Show()
+            board.lvCultivations.Items.Cast(Of ListViewItem).Single(Function(r) r.SubItems(31).Text = bean.ToString).Selected = True
+            board.butEditPlant.PerformClick()
+            Dim timeline = Application.OpenForms.OfType(Of frmTimeline).Single()
+            Assert.Equal(2, timeline.cbStatus.SelectedValue)
+
+            ' A perennial may be harvested in a fortnight with no sowing before it
+            Raise(timeline.lblSelHarvest, "Click", EventArgs.Empty)
+            Raise(timeline.lblJan1, "Click", EventArgs.Empty)
+            Assert.Contains("H", timeline.lblJan1.Tag.ToString)
+
+            timeline.txtSpaceBetweenPlants.Text = "15"
+            timeline.butSaveTimeline.PerformClick()
+            Assert.Equal(bean.ToString, board.lvCultivations.SelectedItems.Cast(Of ListViewItem).Single().SubItems(31).Text)
+        End Using
+        Assert.Empty(Dialogs.Shown)
+        Assert.Equal(2, getFieldValue("tblCultivations", "fCultivationID", bean, "fCultivationStatusID"))
+        Assert.Equal(15, getFieldValue("tblCultivations", "fCultivationID", bean, "fSpaceBetweenPlants"))
+    End Sub
+
+    <Fact>
+    Public Sub ACalendarCopiedToABedIsNoTwinOfItsTemplate()
+        Dim newBed = CreateGardenWithBed()
+        newBed.AddCultivation(1, 5, 10)
+        Using book As New frmPlantsBook
+            book.Show()
+            Dim variety = AllNodes(book.tvPlants.Nodes).Single(Function(n) n.Text = "Tomate Coeur de boeuf")
+            Raise(book.tvPlants, "NodeMouseClick", New TreeNodeMouseClickEventArgs(variety, MouseButtons.Left, 1, 0, 0))
+            book.lvTimeline.Items(0).Selected = True
+            book.butTimelineEdit.PerformClick()
+            Application.OpenForms.OfType(Of frmTimeline).Single().butSaveTimeline.PerformClick()
+        End Using
+        Assert.Empty(Dialogs.Shown)
+        Assert.Empty(Application.OpenForms.OfType(Of frmTimeline))
+    End Sub
+
+End Class
