@@ -26,15 +26,18 @@ Public Class AreaDesignTests
         Mouse(design, "MouseMove", New Point(10, 10))
         Assert.Equal(1, CDec(design.txtLength.Text))
         Assert.Equal(1, CDec(design.txtWidth.Text))
+        design.txtLength.Text = "-2"
+        Mouse(design, "MouseMove", New Point(12, 12))
+        Assert.Equal(1, CDec(design.txtLength.Text))
         design.butNewBed.PerformClick()
 
-        ' A click on the area's resize box, then a release elsewhere
+        ' A click on the area's resize box, then a release elsewhere (inside the grid, past the bed)
         Dim zoom = selectedArea.BitmapZoomRatio
         Dim box As New Point(CInt((600 - 8) * zoom), CInt((200 - 8) * zoom))
         Mouse(design, "MouseDown", box)
         Mouse(design, "MouseUp", box)
-        Mouse(design, "MouseMove", box + New Size(40, 40))
-        Mouse(design, "MouseUp", box + New Size(40, 40))
+        Mouse(design, "MouseMove", box - New Size(40, 0))
+        Mouse(design, "MouseUp", box - New Size(40, 0))
         Assert.Equal(600, getFieldValue("tblAreas", "fAreaID", AreaID, "fLength"))
         Assert.Equal(200, getFieldValue("tblAreas", "fAreaID", AreaID, "fWidth"))
     End Sub

@@ -39,4 +39,22 @@ Public Class CatalogueTests
         Assert.Empty(Dialogs.Shown)
     End Sub
 
+    <Fact>
+    Public Sub CatalogueOffersTheBoardsBedAndKeepsItsViewOptions()
+        CreateGardenWithBed()
+        executeQuery("bed 2", "INSERT INTO tblBeds(fAreaID, fLabel, fBedTypeID, fLength, fWidth, fX, fY) VALUES(1, 'P2', 1, 300, 120, 0, 200);")
+        selectedArea = New Area(AreaID)
+        selectedBed = New Bed(2)
+        Dim book As New frmPlantsBook
+        book.Show()
+        ' The window comes to the front (no window manager here to do it)
+        Raise(book, "Activated", EventArgs.Empty)
+        Assert.Equal(2, book.cbAddToBed.SelectedValue)
+
+        book.mnuTreeViewSortBySupplier.Checked = True
+        book.Close()
+        Assert.True(Global.Sow.My.Settings.frmPlantsBook_mnuTreeViewSortBySupplier_Checked)
+        Global.Sow.My.Settings.Reload()
+    End Sub
+
 End Class

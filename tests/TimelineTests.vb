@@ -22,6 +22,10 @@ Public Class TimelineTests
             Raise(timeline.lblSelHarvest, "Click", EventArgs.Empty)
             Raise(timeline.lblJan1, "Click", EventArgs.Empty)
             Assert.Contains("H", timeline.lblJan1.Tag.ToString)
+            ' and may have a calendar of harvests only
+            Raise(timeline.lblSelBlank, "Click", EventArgs.Empty)
+            Raise(timeline.lblMay1, "Click", EventArgs.Empty)
+            Raise(timeline.lblMay2, "Click", EventArgs.Empty)
 
             timeline.txtSpaceBetweenPlants.Text = "15"
             timeline.butSaveTimeline.PerformClick()
