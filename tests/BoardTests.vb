@@ -121,4 +121,22 @@ Public Class BoardTests
         Assert.Equal(IO.File.ReadAllBytes(dbPath & dbName), IO.File.ReadAllBytes(target))
     End Sub
 
+    <Fact>
+    Public Sub ImportReplacesTheGardensAndKeepsABackup()
+        CreateGardenWithBed()
+        Dim saved = dbPath & "saved.mdb"
+        IO.File.Copy(dbPath & dbName, saved)
+        executeQuery("rename", "UPDATE tblGardens SET fLabel='Renommé' WHERE fGardenID=1;")
+        Using board As New frmBoard
+            board.Show()
+            board.ofdImportDB.FileName = saved
+            Dialogs.Answer(CType(Sub(box) box.Controls.OfType(Of Button).Single(Function(b) b.Text = "Open").PerformClick(), Action(Of Form)), DialogResult.Yes)
+            board.mnuDBImport.PerformClick()
+            Assert.Equal("Potager", board.cbGarden.Text)
+        End Using
+        Assert.Equal("Potager", getFieldValue("tblGardens", "fGardenID", 1, "fLabel"))
+        localDBConnectionString = getCnxString(IO.Directory.GetFiles(dbPath, "backup_*").Single())
+        Assert.Equal("Renommé", getFieldValue("tblGardens", "fGardenID", 1, "fLabel"))
+    End Sub
+
 End Class
