@@ -275,27 +275,36 @@ Namespace Global.System.Data.OleDb
         End Function
     End Class
 
+    ''' <summary>Year, Month and Day of a date kept as ISO text.</summary>
+    Friend MustInherit Class JetDatePart
+        Inherits SqliteFunction
+        Protected MustOverride Function Part(value As DateTime) As Integer
+        Public Overrides Function Invoke(args() As Object) As Object
+            Return If(IsDBNull(args(0)), DBNull.Value, Part(JetDate.Parse(args(0))))
+        End Function
+    End Class
+
     <SqliteFunction(Name:="Year", Arguments:=1, FuncType:=FunctionType.Scalar)>
     Friend Class JetYear
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(args() As Object) As Object
-            Return If(IsDBNull(args(0)), DBNull.Value, JetDate.Parse(args(0)).Year)
+        Inherits JetDatePart
+        Protected Overrides Function Part(value As DateTime) As Integer
+            Return value.Year
         End Function
     End Class
 
     <SqliteFunction(Name:="Month", Arguments:=1, FuncType:=FunctionType.Scalar)>
     Friend Class JetMonth
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(args() As Object) As Object
-            Return If(IsDBNull(args(0)), DBNull.Value, JetDate.Parse(args(0)).Month)
+        Inherits JetDatePart
+        Protected Overrides Function Part(value As DateTime) As Integer
+            Return value.Month
         End Function
     End Class
 
     <SqliteFunction(Name:="Day", Arguments:=1, FuncType:=FunctionType.Scalar)>
     Friend Class JetDay
-        Inherits SqliteFunction
-        Public Overrides Function Invoke(args() As Object) As Object
-            Return If(IsDBNull(args(0)), DBNull.Value, JetDate.Parse(args(0)).Day)
+        Inherits JetDatePart
+        Protected Overrides Function Part(value As DateTime) As Integer
+            Return value.Day
         End Function
     End Class
 

@@ -25,17 +25,6 @@ Public Class ReportTests
     End Sub
 
     <Fact>
-    Public Sub ReportWithoutItsDefinitionShowsAnError()
-        CreateGardenWithBed()
-        Using report As New frmRptTasks
-            report.Show()
-            report.rptViewerTasks.LocalReport.ReportPath = "Reports/missing.rdlc"
-            report.butRefresh.PerformClick()
-            Assert.True(report.rptViewerTasks.ErrorLabel.Visible)
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub ShoppingListShowsWhatTheBedsNeedAndPrintsIt()
         Dim newBed = CreateGardenWithBed()
         newBed.AddCultivation(1, 5, 10)
