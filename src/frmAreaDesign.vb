@@ -1014,7 +1014,7 @@ Public Class frmAreaDesign
                 ' The label is the default prefix followed by the bed count plus one. With 3 beds
                 ' in the area, the new label ends in 4.
                 txtLabel.Text = defaultNewBedLabel & bedNumber + 1
-                cbBedType.SelectedValue = defaultNewBedType
+                cbBedType.SelectedValue = CInt(defaultNewBedType)
                 txtLength.Text = Format(defaultNewBedLength / 100, "0.0")
                 txtWidth.Text = Format(defaultNewBedWidth / 100, "0.0")
 

@@ -27,12 +27,14 @@ Public Class AreaDesignTests
         Assert.Equal(1, CDec(design.txtLength.Text))
         Assert.Equal(1, CDec(design.txtWidth.Text))
         design.txtLength.Text = "-2"
-        Mouse(design, "MouseMove", New Point(12, 12))
-        Assert.Equal(1, CDec(design.txtLength.Text))
-        design.butNewBed.PerformClick()
-
-        ' A click on the area's resize box, then a release elsewhere (inside the grid, past the bed)
         Dim zoom = selectedArea.BitmapZoomRatio
+        Dim freeSpot As New Point(CInt(400 * zoom), CInt(50 * zoom))
+        Mouse(design, "MouseMove", freeSpot)
+        Assert.Equal(1, CDec(design.txtLength.Text))
+        Mouse(design, "MouseClick", freeSpot)
+        Assert.Equal(1, getRowsCount("tblBeds", "fLabel='P2' AND fLength=100 AND fWidth=100 AND fX>=350"))
+
+        ' A click on the area's resize box, then a release elsewhere (inside the grid, past the beds)
         Dim box As New Point(CInt((600 - 8) * zoom), CInt((200 - 8) * zoom))
         Mouse(design, "MouseDown", box)
         Mouse(design, "MouseUp", box)

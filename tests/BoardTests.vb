@@ -96,14 +96,21 @@ Public Class BoardTests
     End Sub
 
     <Fact>
-    Public Sub SupplierFileLabelsItsNameField()
+    Public Sub SupplierFileAddsALabelledSupplier()
         CreateGardenWithBed()
         Using board As New frmBoard
             board.Show()
             board.mnuSuppliersFile.PerformClick()
             Dim file = Application.OpenForms.OfType(Of frmEditTable).Single()
             Assert.Equal("Nom du fournisseur :", file.lblLabel.Text)
+
+            file.butAdd.PerformClick()
+            file.txtLabel.Text = "Semences bio"
+            file.Controls("txtfWebSite").Text = "https://semences.example"
+            file.butUpdate.PerformClick()
         End Using
+        Assert.Empty(Dialogs.Shown)
+        Assert.Equal("https://semences.example", getValueFromQuery("SELECT fWebSite FROM tblSuppliers WHERE fLabel=?;", "fWebSite", New List(Of Object) From {"semences BIO"}))
     End Sub
 
     <Fact>

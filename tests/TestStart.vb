@@ -64,7 +64,9 @@ Public Class DialogAnswers
     Private Sub ticker_Tick(sender As Object, e As EventArgs) Handles ticker.Tick
         Dim box = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal)
         If box Is Nothing OrElse Not answered.Add(box) Then Return
-        Shown.Add(String.Join(" ", box.Controls.OfType(Of Label).Select(Function(l) l.Text)) & box.Text)
+        ' A message box keeps its text in a field of its own
+        Dim message = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Shown.Add(If(message Is Nothing, String.Join(" ", box.Controls.OfType(Of Label).Select(Function(l) l.Text)) & box.Text, message.GetValue(box)))
         Dim reply As Object = If(answers.Count > 0, answers.Dequeue(), DialogResult.Cancel)
         If TypeOf reply Is Action(Of Form) Then
             ' After this tick, so that a box the action opens gets its own tick
