@@ -57,4 +57,30 @@ Public Class CatalogueTests
         Global.Sow.My.Settings.Reload()
     End Sub
 
+    <Fact>
+    Public Sub AVarietyGoesFromTheCatalogueToABedAndToAList()
+        CreateGardenWithBed()
+        Using board As New frmBoard
+            board.Show()
+            board.mnuPlantBook.PerformClick()
+            Dim book = Application.OpenForms.OfType(Of frmPlantsBook).Single()
+            Dim variety = AllNodes(book.tvPlants.Nodes).Single(Function(n) n.Text = "Tomate Coeur de boeuf")
+            Raise(book.tvPlants, "NodeMouseClick", New TreeNodeMouseClickEventArgs(variety, MouseButtons.Left, 1, 0, 0))
+
+            book.rbAddToBed.Checked = True
+            book.cbAddToBed.SelectedValue = BedID
+            book.txtAddToQuantities.Text = "12"
+            book.butInsert.PerformClick()
+            Assert.Equal({"Tomate Coeur de boeuf"}, board.lvCultivations.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+            Assert.Equal("12", board.lvCultivations.Items(0).SubItems(3).Text)
+
+            book.rbAddToList.Checked = True
+            book.cbAddToList.SelectedValue = 2
+            book.butInsert.PerformClick()
+            Assert.Equal(2, board.cbLists.ComboBox.SelectedValue)
+            Assert.Equal({"Tomate Coeur de boeuf"}, board.lvListContent.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+        End Using
+        Assert.Equal({"La variété a été ajoutée à la planche.", "La vaiété a été ajoutée à votre liste."}, Dialogs.Shown.ToArray())
+    End Sub
+
 End Class

@@ -41,4 +41,24 @@ Public Class PlanningTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub SchedulingASowingPutsItOnTodaysDay()
+        Dim newBed = CreateGardenWithBed()
+        Dim cultivationID As Integer = newBed.AddCultivation(1, 5, 10)
+        Using planning As New frmPlanning
+            planning.Show()
+            Assert.Equal(2, planning.lvTodo.Items.Count)
+            planning.TabControl1.SelectedTab = planning.TabPage2
+            planning.lvTodo.Items(0).Selected = True
+            planning.butSchedule.PerformClick()
+
+            Assert.Equal(1, planning.lvTodo.Items.Count)
+            Dim scheduled = planning.lvScheduled.Items.Cast(Of ListViewItem).Single()
+            Assert.Equal(Today, CDate(scheduled.Group.Tag).Date)
+        End Using
+        Assert.Empty(Dialogs.Shown)
+        Assert.Equal(2, getFieldValue("tblCultivations", "fCultivationID", cultivationID, "fCultivationStatusID"))
+        Assert.Equal(Today, CDate(getFieldValue("tblCultivations", "fCultivationID", cultivationID, "fSowingDate")).Date)
+    End Sub
+
 End Class
