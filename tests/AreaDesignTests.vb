@@ -57,4 +57,13 @@ Public Class AreaDesignTests
         Assert.NotNull(bed.GetBitmap())
     End Sub
 
+    <Fact>
+    Public Sub ANewAreaGetsTheDefaultSize()
+        Dim design = OpenAreaDesign()
+        Dialogs.Answer("Serre")
+        design.butNewArea.PerformClick()
+        Assert.Equal("Serre", design.cbArea.Text)
+        Assert.Equal(1, getRowsCount("tblAreas", "fLabel='Serre' AND fLength=600 AND fWidth=200 AND fGardenID=" & GardenID))
+    End Sub
+
 End Class
