@@ -112,6 +112,8 @@ Namespace Global.System.Data.OleDb
             Dim savedParameters As New List(Of String)
             Dim text As New Global.System.Text.StringBuilder
             Dim placeholders = 0
+            ' UPDATE t SET t.x=...: the SET targets lose their table name
+            Dim updated = Regex.Match(sql, "^\s*UPDATE\s+(\w+)\s+SET\b", RegexOptions.IgnoreCase)
 
             For Each part As Match In Regex.Matches(sql, "'(?:[^']|'')*'|[^']+")
                 Dim piece = part.Value
@@ -120,7 +122,6 @@ Namespace Global.System.Data.OleDb
                     Continue For
                 End If
                 piece = Regex.Replace(piece, "\bDELETE\s+\*\s+FROM\b", "DELETE FROM", RegexOptions.IgnoreCase)
-                Dim updated = Regex.Match(piece, "^\s*UPDATE\s+(\w+)\s+SET\b", RegexOptions.IgnoreCase)
                 If updated.Success Then piece = Regex.Replace(piece, "\b" & updated.Groups(1).Value & "\.(?=\w)", "", RegexOptions.IgnoreCase)
                 piece = Regex.Replace(piece, "(?<=\b(?:FROM|JOIN)[\s(]+)req\w+\b", Function(m) SavedQuery(m.Value, savedParameters), RegexOptions.IgnoreCase)
                 piece = Regex.Replace(piece, "\?", Function(m)
