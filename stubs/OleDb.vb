@@ -2,8 +2,9 @@
 ' exist here. The same classes, with only the members the program calls, hand the work to SQLite
 ' through Mono.Data.Sqlite and give the program what Jet would: columns read by name whatever
 ' their case, Int32 integers, Jet's SQL (DELETE *, qualified SET targets, Now, DateSerial, Year,
-' Month, Day, InStr, LIKE and text that ignore case), dates written as text in the current
-' culture, and the saved queries with parameters kept in tblSavedQueries.
+' Month, Day, InStr, LIKE and text that ignore case, "--" as two minus signs), dates written as
+' text in the current culture, Yes/No columns as Booleans wherever they are read, and the saved
+' queries with parameters kept in tblSavedQueries.
 ' The database is exactly the file that Data Source names; the password is not used.
 Imports System.Globalization
 Imports System.Text.RegularExpressions
@@ -45,6 +46,7 @@ Namespace Global.System.Data.OleDb
 
         Friend Property Sqlite As SqliteConnection
         Private ReadOnly dataSource As String
+        Private yesNo As HashSet(Of String)
 
         Shared Sub New()
             SqliteFunction.RegisterFunction(GetType(JetNoCase))
@@ -66,6 +68,19 @@ Namespace Global.System.Data.OleDb
             Sqlite = New SqliteConnection("Data Source=" & dataSource & ";Version=3;")
             Sqlite.Open()
         End Sub
+
+        ''' <summary>Names of the columns declared BOOLEAN in the tables (Access's Yes/No).</summary>
+        Friend Function YesNoColumns() As HashSet(Of String)
+            If yesNo Is Nothing Then
+                yesNo = New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+                Using command As New SqliteCommand("SELECT DISTINCT p.name FROM sqlite_master AS m, pragma_table_info(m.name) AS p WHERE m.type='table' AND p.type='BOOLEAN';", Sqlite), reader = command.ExecuteReader()
+                    While reader.Read()
+                        yesNo.Add(reader.GetString(0))
+                    End While
+                End Using
+            End If
+            Return yesNo
+        End Function
 
         Public Sub Close()
             If Sqlite IsNot Nothing Then Sqlite.Dispose()
@@ -99,7 +114,7 @@ Namespace Global.System.Data.OleDb
         ''' </summary>
         Public Function ExecuteReader() As OleDbDataReader
             Using command = ToSqlite(), reader = command.ExecuteReader()
-                Return New OleDbDataReader(reader)
+                Return New OleDbDataReader(reader, connection.YesNoColumns())
             End Using
         End Function
 
@@ -121,6 +136,8 @@ Namespace Global.System.Data.OleDb
                     text.Append(JetDate.FromCultureLiteral(piece))
                     Continue For
                 End If
+                ' Jet reads "--1" as minus minus one, SQLite as the start of a comment
+                piece = piece.Replace("--", "- -")
                 piece = Regex.Replace(piece, "\bDELETE\s+\*\s+FROM\b", "DELETE FROM", RegexOptions.IgnoreCase)
                 If updated.Success Then piece = Regex.Replace(piece, "\b" & updated.Groups(1).Value & "\.(?=\w)", "", RegexOptions.IgnoreCase)
                 piece = Regex.Replace(piece, "(?<=\b(?:FROM|JOIN)[\s(]+)req\w+\b", Function(m) SavedQuery(m.Value, savedParameters), RegexOptions.IgnoreCase)
@@ -158,7 +175,7 @@ Namespace Global.System.Data.OleDb
         Friend ReadOnly Rows As New List(Of Object())
         Private position As Integer = -1
 
-        Friend Sub New(reader As SqliteDataReader)
+        Friend Sub New(reader As SqliteDataReader, yesNoColumns As HashSet(Of String))
             For i = 0 To reader.FieldCount - 1
                 Columns.Add(reader.GetName(i))
                 If Not names.ContainsKey(reader.GetName(i)) Then names.Add(reader.GetName(i), i)
@@ -169,6 +186,8 @@ Namespace Global.System.Data.OleDb
                     row(i) = reader.GetValue(i)
                     ' Jet's Long Integer is an Int32
                     If TypeOf row(i) Is Long AndAlso CLng(row(i)) >= Integer.MinValue AndAlso CLng(row(i)) <= Integer.MaxValue Then row(i) = CInt(row(i))
+                    ' A Yes/No column is a Boolean in every row, from a table or a saved query's UNION
+                    If TypeOf row(i) Is Integer AndAlso yesNoColumns.Contains(Columns(i)) Then row(i) = CInt(row(i)) <> 0
                 Next
                 Rows.Add(row)
             End While

@@ -45,6 +45,10 @@ Public Class ReportTests
             Assert.Equal({"Carotte"}, shop.lvSummary.Items.Cast(Of ListViewItem).Select(Function(r) r.Text).ToArray())
             shop.cbFilter.SelectedIndex = 1
             Assert.Equal({"Tomate Coeur de boeuf"}, shop.lvSummary.Items.Cast(Of ListViewItem).Select(Function(r) r.Text).ToArray())
+            ' Shown as in stock, and saved again as such
+            Assert.True(shop.lvSummary.Items(0).Checked)
+            shop.butSave.PerformClick()
+            Assert.True(getFieldValue("tblPlants", "fPlantID", 1, "fInStock"))
 
             ' Another supplier than the tomato's
             shop.cbSupplier.ComboBox.SelectedValue = 2

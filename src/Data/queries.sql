@@ -55,7 +55,8 @@ CREATE VIEW reqRptShoppingList AS
                     WHERE tblCultivations.fSeasonID = planned.fSeasonID AND tblCultivations.fBedID = planned.fBedID AND tblPlants.fPlantTypeID = planned.fPlantTypeID);
 
 -- To-do list of a season: each step of a cultivation's calendar (indoor sowing, outdoor sowing,
--- planting, harvest) over its fortnights, then the tasks still to schedule
+-- planting, harvest) over its fortnights, then the tasks still to schedule, at their fortnight or
+-- at the fortnight of their date (a scheduled task sent back to the list)
 INSERT INTO tblSavedQueries VALUES ('reqPlanningMerged', '
   SELECT ''#CULTIVATION'' AS fTaskLabel, c.fCultivationID AS fID, MIN(p.fFortnightNumber) AS fMinFN, MAX(p.fFortnightNumber) AS fMaxFN,
     c.fCultivationStatusID AS fStatusID, '''' AS fNote, b.fAreaID, a.fLabel AS fAreaLabel, c.fBedID, b.fLabel AS fBedLabel, pl.fLabel_fr AS fPlantLabel,
@@ -79,10 +80,10 @@ INSERT INTO tblSavedQueries VALUES ('reqPlanningMerged', '
     INNER JOIN tblBeds AS b ON c.fBedID = b.fBedID INNER JOIN tblAreas AS a ON b.fAreaID = a.fAreaID
   WHERE c.fSeasonID = @pSeasonID AND p.fHarvest = 1 GROUP BY c.fCultivationID
   UNION ALL
-  SELECT tt.fLabel_fr, t.fTaskID, t.fFortnightNumber, t.fFortnightNumber, t.fStatus, IFNULL(t.fNote, ''''), t.fAreaID, a.fLabel, t.fBedID, b.fLabel, pl.fLabel_fr, 0, 0, 0, 0
-  FROM tblTasks AS t INNER JOIN tblTasksTypes AS tt ON t.fTaskTypeID = tt.fTaskTypeID LEFT JOIN tblAreas AS a ON t.fAreaID = a.fAreaID
+  SELECT tt.fLabel_fr, t.fTaskID, IFNULL(t.fFortnightNumber, fDateFN), IFNULL(t.fFortnightNumber, fDateFN), t.fStatus, IFNULL(t.fNote, ''''), t.fAreaID, a.fLabel, t.fBedID, b.fLabel, pl.fLabel_fr, 0, 0, 0, 0
+  FROM (SELECT *, Month(fDate) * 2 - 1 + (Day(fDate) > 15) AS fDateFN FROM tblTasks) AS t INNER JOIN tblTasksTypes AS tt ON t.fTaskTypeID = tt.fTaskTypeID LEFT JOIN tblAreas AS a ON t.fAreaID = a.fAreaID
     LEFT JOIN tblBeds AS b ON t.fBedID = b.fBedID LEFT JOIN tblCultivations AS c ON t.fCultivationID = c.fCultivationID LEFT JOIN tblPlants AS pl ON c.fPlantID = pl.fPlantID
-  WHERE t.fSeasonID = @pSeasonID AND t.fStatus = 0 AND t.fFortnightNumber IS NOT NULL');
+  WHERE t.fSeasonID = @pSeasonID AND t.fStatus = 0 AND IFNULL(t.fFortnightNumber, fDateFN) IS NOT NULL');
 
 -- What is scheduled in a season, by date: sowings, plantings and tasks
 INSERT INTO tblSavedQueries VALUES ('reqScheduleMerged', '

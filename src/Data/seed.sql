@@ -13,7 +13,8 @@ INSERT INTO tblUnits VALUES (1, 'kg', 1), (2, 'pièce', 1);
 INSERT INTO tblTasksTypes VALUES (1, 'Récolte', 1), (2, 'Arrosage', 1), (3, 'Désherbage', 1);
 INSERT INTO tblLists VALUES (1, 'Liste de souhaits', 1), (2, 'Favoris', 1);
 INSERT INTO tblSuppliers VALUES (1, 'Aucun fournisseur', NULL, 1), (2, 'Graines du potager', 'https://graines.example', 0);
-INSERT INTO tblPlantsClasses VALUES (1, 'Légumes-fruits', 1), (2, 'Légumes-racines', 1), (3, 'Légumes-feuilles', 1);
+INSERT INTO tblPlantsClasses VALUES (1, 'Légumes-fruits', 1), (2, 'Légumes-racines', 1), (3, 'Légumes-feuilles', 1), (4, 'Légumes-bulbes', 1), (5, 'Légumes-tiges', 1),
+  (6, 'Légumes-fleurs', 1), (7, 'Légumineuses', 1), (8, 'Aromatiques', 1), (9, 'Fleurs', 1);
 
 -- Species (their icons are Images/PlantsTypes/Template1/<fPlantTypeID>.png)
 INSERT INTO tblPlantsTypes VALUES (1, 'Tomate', 80, 50, 1, 1), (2, 'Carotte', 25, 5, 2, 1), (3, 'Laitue', 30, 30, 3, 1), (4, 'Haricot', 40, 10, 1, 1);
