@@ -167,7 +167,7 @@ Public Class frmAreaDesign
             Dim tempLength As Integer = (CDbl(txtLength.Text) * 100)
 
             If Not IsNumeric(txtWidth.Text) Then txtWidth.Text = defaultNewBedWidth / 100
-            If CDec(txtWidth.Text) = 0 Then
+            If CDec(txtWidth.Text) <= 0 Then
                 txtWidth.Text = defaultNewBedWidth / 100
             End If
             Dim tempWidth As Integer = (CDbl(txtWidth.Text) * 100)
@@ -826,6 +826,7 @@ Public Class frmAreaDesign
 
                         'Refresh selected area from DB
                         selectedArea = New Area(cbArea.ComboBox.SelectedValue)
+                        fillComboBoxWithDB(cbArea.ComboBox, "tblAreas", "fAreaID", "fLabel", selectedArea.ID, "fGardenID=" & currentGardenID, "")
 
                         'Re-Draw the area
                         drawArea()
@@ -947,6 +948,7 @@ Public Class frmAreaDesign
             selectedArea.BitmapZoomAdjust(drawingZone.Width, drawingZone.Height)
             selectedArea.Refresh()
             drawArea()
+            updateZoomLabel()
         End If
     End Sub
 
@@ -975,6 +977,7 @@ Public Class frmAreaDesign
                 'Re-create the new area
                 selectedArea = New Area(newAreaID)
                 selectedArea.BitmapZoomRatio = defaultNewAreaZoom
+                updateZoomLabel()
 
                 'Activate all controls concerning area
                 activateAreaControls()

@@ -113,6 +113,7 @@ Partial Public Class frmBoard
             tslWarningSave_seasonBed.Visible = False
             ' The bed is rebuilt from the database for the current season even when no cultivation
             ' moved, so it matches what was just saved.
+            selectedBed.LayoutID = newLayoutID
             selectedBed.SetLayout(currentSeasonID, -1)
             selectedBed.Populate(currentSeasonID, False, False)
             refreshLayoutControls()

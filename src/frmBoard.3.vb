@@ -292,6 +292,7 @@ Partial Public Class frmBoard
             If (executeQuery("Ajout d'une saison", "INSERT INTO tblSeasons(fYear, fLabel) VALUES(" & Now.Year & ", '" & Now.Year & "')", Nothing) = True) Then
                 MsgBox("Saison " & Now.Year & " créée", MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
                 Call fillComboBoxWithDB(cbSeason.ComboBox, "tblSeasons", "fSeasonID", "fLabel", -1, "", "")
+                cbSeason_SelectedIndexChanged(cbSeason, EventArgs.Empty)
                 Exit Sub
             End If
 

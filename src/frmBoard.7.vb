@@ -128,7 +128,7 @@ Partial Public Class frmBoard
             selectedBed.SetLayout(currentSeasonID, -1)
             selectedBed.Populate(currentSeasonID, False, False)
             drawArea()
-            drawBed(New List(Of Integer) From {selectedBed.ID})
+            drawBed(Nothing)
          End If
       End If
    End Sub
@@ -225,6 +225,7 @@ Partial Public Class frmBoard
                If Not lEffectedBeds.Contains(lCultivationLine.Group.Tag) Then lEffectedBeds.Add(lCultivationLine.Group.Tag)
             End If
          Next
+         If lEffectedCultivations.Count = 0 Then Exit Sub
          selectedBed.SetLayout(currentSeasonID, -1)
          selectedBed.Populate(currentSeasonID, False, False)
          drawBed(lEffectedCultivations)

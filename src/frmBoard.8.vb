@@ -433,10 +433,19 @@ Partial Public Class frmBoard
 
             If MsgBox("Confirmez-vous vouloir supprimer " & lvBedTaskHistory.SelectedItems.Count & " tâche(s) sélectionnée(s)?", vbQuestion + vbYesNo) = vbYes Then
 
+                Dim ignoreAllActionType As Boolean = False
                 For Each vItem As ListViewItem In lvBedTaskHistory.SelectedItems
-                    ' Val gives 0 for text with no leading digits, so bad text deletes WHERE
-                    ' fTaskID=0 instead of throwing. For example, "12abc" gives 12.
-                    executeQuery("Suppression tâche", "DELETE FROM tblTasks WHERE fTaskID=" & CLng(Val(vItem.SubItems(2).Text)) & ";", Nothing)
+                    ' A sowing or planting holds a cultivation's ID: it stays, as in the planning.
+                    If vItem.SubItems(3).Text = "#SOWING" Or vItem.SubItems(3).Text = "#PLANTING" Then
+                        If ignoreAllActionType = False Then
+                            MsgBox("Impossible de supprimer certaines tâches sélectionnées car elles sont liées à des cultures. Vous devez supprimer les cultures concernées ou changer leur mode de culture.", 48)
+                            ignoreAllActionType = True
+                        End If
+                    Else
+                        ' Val gives 0 for text with no leading digits, so bad text deletes WHERE
+                        ' fTaskID=0 instead of throwing. For example, "12abc" gives 12.
+                        executeQuery("Suppression tâche", "DELETE FROM tblTasks WHERE fTaskID=" & CLng(Val(vItem.SubItems(2).Text)) & ";", Nothing)
+                    End If
                 Next
 
                 refreshBedTasksHistory()
@@ -532,6 +541,7 @@ Partial Public Class frmBoard
 
                             'ajouter le taskID
                             .SubItems.Add(vResultSet.GetValue("fID"))
+                            .SubItems.Add(vResultSet.GetValue("fTaskLabel"))
 
                         End With
                         lvBedTaskHistory.Items.Add(vItem)

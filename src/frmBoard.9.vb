@@ -189,7 +189,7 @@ Partial Public Class frmBoard
         fillComboBoxWithDB(cbBeds.ComboBox, "tblBeds", "fBedID", "fLabel", -1, "fBedID=-1", "")
 
         lvCultivations.Items.Clear()
-        lvBedsPlantsTypesPlanned.Items.Clear()
+        fillBedPlantsTypesListview()
         lvBedTaskHistory.Items.Clear()
         lvHarvest.Items.Clear()
         lvStats.Items.Clear()
@@ -256,6 +256,7 @@ Partial Public Class frmBoard
                 ' Deletion only sets the archive flag and date. Rows stay in the database, and the
                 ' refill below hides archived plans.
                 If executeQuery("Suppression d'un plan", "UPDATE tblGardens SET fArchived=True, fArchivedDate=Now() WHERE fGardenID=" & cbGarden.ComboBox.SelectedValue & ";", Nothing) Then
+                    currentGardenID = 0
                     clearForm()
                     fillComboBoxWithDB(cbGarden.ComboBox, "tblGardens", "fGardenID", "fLabel", currentGardenID, "fArchived<>True", "")
                 End If

@@ -470,6 +470,7 @@ Partial Class frmBoard
         ' 
         ' mnuLVCult_ShowAll
         ' 
+        mnuLVCult_ShowAll.CheckOnClick = True
         mnuLVCult_ShowAll.Name = "mnuLVCult_ShowAll"
         mnuLVCult_ShowAll.Size = New Size(320, 22)
         mnuLVCult_ShowAll.Text = "Afficher toutes les cultures pour la saison"

@@ -191,6 +191,7 @@ Public Class frmGroups
                 If executeQuery("Suppresion groupe", "DELETE FROM tblGroups WHERE fGroupID=?;", New List(Of Object)({cbGroup.ComboBox.SelectedValue})) Then
                     lvGroupItems.Items.Clear()
                     fillComboBoxWithDB(cbGroup.ComboBox, "tblGroups", "fGroupID", "fLabel", -1, "", "")
+                    refreshGroupListView()
                     refreshListColors()
                 End If
             End If
@@ -213,6 +214,7 @@ Public Class frmGroups
                     If executeQuery("Mise à jour groupe", "UPDATE tblGroups SET fLabel=? WHERE fGroupID=?;", New List(Of Object)({labelx, cbGroup.ComboBox.SelectedValue})) Then
                         fillComboBoxWithDB(cbGroup.ComboBox, "tblGroups", "fGroupID", "fLabel", -1, "", "")
                         cbGroup.ComboBox.SelectedValue = selectedID
+                        refreshListColors()
                     End If
                 End If
             End If

@@ -240,9 +240,12 @@ Public Class frmTimeline
             ' This flag is only set on the cultivation path, when a spacing changed. The selected
             ' bed is then rebuilt and redrawn.
             If refreshCultivationsProperties = True Then
+                Dim cultivationBed As New Bed(getFieldValue("tblCultivations", "fCultivationID", CInt(txtCultivationID.Text), "fBedID"))
+                cultivationBed.SetLayout(currentSeasonID, -1)
+                cultivationBed.Populate(currentSeasonID, False, False)
+                cultivationBed.UpdateCultivationsProperties()
                 selectedBed.SetLayout(currentSeasonID, -1)
                 selectedBed.Populate(currentSeasonID, False, False)
-                selectedBed.UpdateCultivationsProperties()
                 myBoard.refreshCultivationsListview(New List(Of Integer) From {txtCultivationID.Text}, Nothing)
                 myBoard.showBed(-1)
             End If

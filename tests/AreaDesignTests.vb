@@ -27,10 +27,12 @@ Public Class AreaDesignTests
         Assert.Equal(1, CDec(design.txtLength.Text))
         Assert.Equal(1, CDec(design.txtWidth.Text))
         design.txtLength.Text = "-2"
+        design.txtWidth.Text = "-0,5"
         Dim zoom = selectedArea.BitmapZoomRatio
         Dim freeSpot As New Point(CInt(400 * zoom), CInt(50 * zoom))
         Mouse(design, "MouseMove", freeSpot)
         Assert.Equal(1, CDec(design.txtLength.Text))
+        Assert.Equal(1, CDec(design.txtWidth.Text))
         Mouse(design, "MouseClick", freeSpot)
         Assert.Equal(1, getRowsCount("tblBeds", "fLabel='P2' AND fLength=100 AND fWidth=100 AND fX>=350"))
 
@@ -52,6 +54,9 @@ Public Class AreaDesignTests
         Next
         Assert.True(selectedArea.BitmapZoomRatio < 1 / 24)
         Assert.NotNull(selectedArea.GetBitmap())
+        ' Fitted again, the label says so
+        design.butZoomAdjust.PerformClick()
+        Assert.Equal("Zoom " & Format(selectedArea.BitmapZoomRatio * 100, "0") & "%", design.lblZoom.Text)
         Dim bed = New Bed(BedID) With {.BitmapZoomRatio = 0.05D}
         bed.SetLayout(currentSeasonID)
         Assert.NotNull(bed.GetBitmap())
@@ -64,6 +69,13 @@ Public Class AreaDesignTests
         design.butNewArea.PerformClick()
         Assert.Equal("Serre", design.cbArea.Text)
         Assert.Equal(1, getRowsCount("tblAreas", "fLabel='Serre' AND fLength=600 AND fWidth=200 AND fGardenID=" & GardenID))
+        Assert.Equal("Zoom " & Format(defaultNewAreaZoom * 100, "0") & "%", design.lblZoom.Text)
+
+        ' Saved under a new name, the area is shown under it
+        design.txtAreaLabel.Text = "Grande serre"
+        Dialogs.Answer(DialogResult.OK)
+        design.butAreaSave.PerformClick()
+        Assert.Equal("Grande serre", design.cbArea.Text)
     End Sub
 
 End Class

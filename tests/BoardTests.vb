@@ -19,8 +19,6 @@ Public Class BoardTests
         Using board As New frmBoard
             board.Show()
             Assert.Equal("Allée", board.cbAreas.Text)
-            ' The first click ticks the menu, the second lists
-            board.mnuLVCult_ShowAll.PerformClick()
             board.mnuLVCult_ShowAll.PerformClick()
             Assert.Equal(4, Rows(board).Count)
 
@@ -65,8 +63,14 @@ Public Class BoardTests
             board.Show()
             Dialogs.Answer(DialogResult.Yes)
             board.butDeleteGarden.PerformClick()
+            ' No garden is shown: the area editor does not open on the deleted one
+            Dialogs.Answer(DialogResult.OK)
+            board.butEditArea.PerformClick()
+            Assert.Empty(Application.OpenForms.OfType(Of frmAreaDesign))
             Dialogs.Answer("Jardin 3")
             board.butAddGarden.PerformClick()
+            ' Its species can be planned
+            Assert.Equal(4, board.lvBedsPlantsTypesPlanned.Items.Count)
             Assert.Equal({"Jardin 3", "Verger"}, board.cbGarden.ComboBox.Items.Cast(Of DataRowView).Select(Function(r) r("fLabel")).ToArray())
             Dialogs.Answer("Jardin trois")
             board.butRenameGarden.PerformClick()
@@ -144,6 +148,81 @@ Public Class BoardTests
         Assert.Equal("Potager", getFieldValue("tblGardens", "fGardenID", 1, "fLabel"))
         localDBConnectionString = getCnxString(IO.Directory.GetFiles(dbPath, "backup_*").Single())
         Assert.Equal("Renommé", getFieldValue("tblGardens", "fGardenID", 1, "fLabel"))
+    End Sub
+
+    <Fact>
+    Public Sub TheFirstSeasonIsTheOneTheBoardWorksOn()
+        StartOnNewDatabase()
+        executeQuery("garden", "INSERT INTO tblGardens(fGardenID, fLabel) VALUES(1, 'Potager');")
+        executeQuery("area", "INSERT INTO tblAreas(fAreaID, fGardenID, fAreaTypeID, fLabel, fLength, fWidth) VALUES(1, 1, 1, 'Zone A', 600, 200);")
+        executeQuery("bed", "INSERT INTO tblBeds(fAreaID, fLabel, fBedTypeID, fLength, fWidth, fX, fY) VALUES(1, 'P1', 1, 300, 120, 0, 0);")
+        currentGardenID = GardenID
+        currentSeasonID = -1
+        Using board As New frmBoard
+            board.Show()
+            Dialogs.Answer(DialogResult.OK)
+            board.butAddSeason.PerformClick()
+            Assert.Equal(getFieldValue("tblSeasons", "fYear", Now.Year, "fSeasonID"), currentSeasonID)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ASavedLayoutIsUsedAtOnceAndASingleLineIsKept()
+        Dim newBed = CreateGardenWithBed()
+        Using board As New frmBoard
+            board.Show()
+            board.cbCultivationsLayouts.SelectedValue = 1
+            board.butUpdateBedLayout.PerformClick()
+            Assert.Equal(1, selectedBed.LayoutID)
+
+            ' Taking a line from a cultivation that has only one changes nothing
+            selectedBed.AddCultivation(1, 5, 1)
+            board.refreshCultivationsListview()
+            board.lvCultivations.Items(0).Selected = True
+            board.butLVCult_removeLine.PerformClick()
+            Assert.Single(board.lvCultivations.Items)
+        End Using
+        Assert.Empty(Dialogs.Shown)
+    End Sub
+
+    <Fact>
+    Public Sub APastedCultivationHighlightsNoOther()
+        CreateGardenWithBed()
+        executeQuery("grid", "UPDATE tblSeasonsBeds SET fCultivationLayoutID=3, fRowsCount=1, fColumnsCount=2;")
+        Dim newBed As New Bed(BedID)
+        newBed.SetLayout(currentSeasonID)
+        ' The first cultivation has the bed's number
+        Assert.Equal(BedID, newBed.AddCultivation(1, 5, 0, 1))
+        Dim second As Integer = newBed.AddCultivation(1, 5, 0, 2)
+        Using board As New frmBoard
+            board.Show()
+            Dim row = Rows(board).Single(Function(r) r.SubItems(31).Text = second.ToString)
+            row.Selected = True
+            board.mnuCultivationLV_Copy.PerformClick()
+            board.mnuCultivationLV_Paste_Superpose.PerformClick()
+            Dim drawing = CType(board.drawingZoneBed.BackgroundImage, Bitmap)
+            Dim blue = Color.Blue.ToArgb()
+            Assert.DoesNotContain(blue, From x In Enumerable.Range(0, drawing.Width) From y In Enumerable.Range(0, drawing.Height) Select drawing.GetPixel(x, y).ToArgb())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ASowingInTheBedHistoryIsNotDeletedAsATask()
+        Dim newBed = CreateGardenWithBed()
+        Dim cultivationID As Integer = newBed.AddCultivation(1, 5, 10)
+        executeQuery("sown", "UPDATE tblCultivations SET fCultivationStatusID=2, fSowingDate='" & Now & "' WHERE fCultivationID=" & cultivationID & ";")
+        ' A task with the same number
+        executeQuery("task", "INSERT INTO tblTasks(fTaskID, fTaskTypeID, fSeasonID, fAreaID, fBedID, fDate, fStatus) VALUES(" & cultivationID & ", 2, " & currentSeasonID & ", 1, 1, '" & Now & "', 1);")
+        Using board As New frmBoard
+            board.Show()
+            CType(board.TabPage2.Parent, TabControl).SelectedTab = board.TabPage2
+            Dim sowing = board.lvBedTaskHistory.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(3).Text = "#SOWING")
+            sowing.Selected = True
+            Dialogs.Answer(DialogResult.Yes, DialogResult.OK)
+            board.butBedTaskDelete.PerformClick()
+            Assert.Equal(2, board.lvBedTaskHistory.Items.Count)
+        End Using
+        Assert.Equal(1, getRowsCount("tblTasks"))
     End Sub
 
 End Class

@@ -21,4 +21,23 @@ Public Class GroupsTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub RenamingOrDeletingAGroupKeepsTheShownGroupsSpeciesAndColours()
+        StartOnNewDatabase()
+        executeQuery("groups", "INSERT INTO tblGroups(fLabel) VALUES('Fruits'), ('Racines');")
+        executeQuery("members", "INSERT INTO tblGroupsPlantsTypes(fGroupID, fPlantTypeID) VALUES(1, 1), (2, 2);")
+        Using groups As New frmGroups
+            groups.Show()
+            groups.cbGroup.ComboBox.SelectedValue = 1
+            Dialogs.Answer("Fruits rouges")
+            groups.butRenameGroup.PerformClick()
+            Assert.Equal(Color.Green, groups.lvPlantsTypes.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "Carotte").ForeColor)
+
+            Dialogs.Answer(DialogResult.Yes)
+            groups.butDeleteGroup.PerformClick()
+            Assert.Equal("Racines", groups.cbGroup.Text)
+            Assert.Equal({"Carotte"}, groups.lvGroupItems.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+        End Using
+    End Sub
+
 End Class

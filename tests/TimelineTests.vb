@@ -52,4 +52,28 @@ Public Class TimelineTests
         Assert.Empty(Application.OpenForms.OfType(Of frmTimeline))
     End Sub
 
+    <Fact>
+    Public Sub ACultivationOfAnotherBedIsRecountedOnItsOwnBed()
+        CreateGardenWithBed()
+        executeQuery("bed 2", "INSERT INTO tblBeds(fAreaID, fLabel, fBedTypeID, fLength, fWidth, fX, fY) VALUES(1, 'P2', 1, 300, 120, 0, 200);")
+        executeQuery("grid", "INSERT INTO tblSeasonsBeds(fSeasonID, fBedID, fCultivationLayoutID, fPlannedOption, fRowsCount, fColumnsCount) VALUES(" & currentSeasonID & ", 2, 3, 0, 2, 2);")
+        Dim otherBed As New Bed(2)
+        otherBed.SetLayout(currentSeasonID)
+        Dim cultivationID As Integer = otherBed.AddCultivation(1, 5, 0, 1)
+        executeQuery("spacing", "UPDATE tblCultivations SET fSpaceBetweenRows=30, fSpaceBetweenPlants=30, fQuantity=10 WHERE fCultivationID=" & cultivationID & ";")
+
+        Using board As New frmBoard
+            board.Show()
+            board.mnuLVCult_ShowAll.PerformClick()
+            board.lvCultivations.Items.Cast(Of ListViewItem).Single(Function(r) r.SubItems(31).Text = cultivationID.ToString).Selected = True
+            board.butEditPlant.PerformClick()
+            Dim timeline = Application.OpenForms.OfType(Of frmTimeline).Single()
+            timeline.txtSpaceBetweenRows.Text = "50"
+            timeline.txtSpaceBetweenPlants.Text = "50"
+            timeline.butSaveTimeline.PerformClick()
+        End Using
+        ' A cell of 1.50 m by 0.60 m holds 3 plants 50 cm apart
+        Assert.Equal(3, getFieldValue("tblCultivations", "fCultivationID", cultivationID, "fQuantity"))
+    End Sub
+
 End Class
