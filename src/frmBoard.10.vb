@@ -396,17 +396,21 @@ Partial Public Class frmBoard
 
     Private Sub moveFromListToSelectedBed(ByVal makeCopy As Boolean)
         If selectedBed IsNot Nothing Then
-            For i As Integer = 0 To lvListContent.SelectedItems.Count - 1
+            ' The menu also serves the search results, whose rows belong to no list
+            Dim fromSearch As Boolean = cmsListsContentListview.SourceControl Is lvSearchContent
+            Dim source As ListView = If(fromSearch, lvSearchContent, lvListContent)
+            For i As Integer = 0 To source.SelectedItems.Count - 1
                 ' Sub-items 27, 29 and 30 hold the list entry, cultivation and timeline IDs; these
-                ' positions must match how lvListContent is filled.
-                Dim currentListContentID As Integer = lvListContent.SelectedItems(i).SubItems(27).Text
-                Dim currentCultivationID As Integer = lvListContent.SelectedItems(i).SubItems(29).Text
-                Dim currentTimeLineID As Integer = lvListContent.SelectedItems(i).SubItems(30).Text
+                ' positions must match how lvListContent is filled. Search rows hold the plant
+                ' and timeline IDs at 27 and 28.
+                Dim currentListContentID As Integer = source.SelectedItems(i).SubItems(27).Text
+                Dim currentCultivationID As Integer = source.SelectedItems(i).SubItems(If(fromSearch, 27, 29)).Text
+                Dim currentTimeLineID As Integer = source.SelectedItems(i).SubItems(If(fromSearch, 28, 30)).Text
                 'Add the cultivation to the bed
                 selectedBed.AddCultivation(currentCultivationID, currentTimeLineID, 1, 1)
                 ' Only a move deletes the list entry and its timeline; a copy leaves both, so the
                 ' plant stays in the list.
-                If makeCopy = False Then
+                If makeCopy = False And Not fromSearch Then
                     'Delete the association to the list and the timeline of the table
                     executeQuery("Retrait d'une plante d'une liste", "DELETE FROM tblListsPlants WHERE fListPlantID=" & currentListContentID & ";", Nothing)
                     executeQuery("Suppression d'une timeline", "DELETE FROM tblTimelines WHERE fTimelineID=" & currentTimeLineID & ";", Nothing)
@@ -424,7 +428,9 @@ Partial Public Class frmBoard
         End If
     End Sub
     Private Sub mnuListsContentLV_ShowPlantDetail_Click(sender As Object, e As EventArgs) Handles mnuListsContentLV_ShowPlantDetail.Click
-        If lvListContent.SelectedItems.Count > 0 Then
+        If cmsListsContentListview.SourceControl Is lvSearchContent Then
+            If lvSearchContent.SelectedItems.Count > 0 Then showPlantInPlantBook(CInt(lvSearchContent.SelectedItems(0).SubItems(27).Text))
+        ElseIf lvListContent.SelectedItems.Count > 0 Then
             showPlantInPlantBook(CInt(lvListContent.SelectedItems(0).SubItems(29).Text))
         End If
     End Sub

@@ -91,7 +91,7 @@ Partial Public Class frmBoard
                 total += 1
 
                 ' Check association
-                If lvCultivations.SelectedItems.Count > 0 Then
+                If searchEngine_associationWithPlant = True And lvCultivations.SelectedItems.Count > 0 Then
                     For Each selectedCultivation As ListViewItem In lvCultivations.SelectedItems
                         ' Do not take "dead end" into account
                         If selectedCultivation.SubItems(31).Text <> "0" Then

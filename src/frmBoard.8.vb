@@ -77,6 +77,7 @@ Partial Public Class frmBoard
                 ' items.
                 fillComboBoxWithDB(cbLists.ComboBox, "tblLists", "fListID", "fLabel", -1, "", "")
                 cbLists.ComboBox.SelectedValue = newID
+                refreshListContentListview()
 
             End If
 
@@ -256,10 +257,12 @@ Partial Public Class frmBoard
             cbAssociationPlantTypeID.Visible = True
         End If
 
-        ' Only index 1 reloads the bed with True as the second Populate argument. Index 2 colours
-        ' from the flags the bed already holds.
+        ' Index 1 reloads the bed with the associations of the whole bed, index 2 with those of
+        ' the cultivations in contact.
         If cbShowAssociation.SelectedIndex = 1 Then
             selectedBed.Populate(currentSeasonID, True, False)
+        ElseIf cbShowAssociation.SelectedIndex = 2 Then
+            selectedBed.Populate(currentSeasonID, False, True)
         End If
 
         applyAssociationColors()
@@ -338,7 +341,7 @@ Partial Public Class frmBoard
         Dim vPlantID As Integer = CInt(lvCultivations.SelectedItems(0).SubItems(32).Text)
         Dim vPlantTypeID As Integer = CInt(lvCultivations.SelectedItems(0).SubItems(33).Text)
 
-        addToList(CInt(cbLists.ComboBox.SelectedValue), vCultivationID, vPlantID, vPlantTypeID, False)
+        addToList(1, vCultivationID, vPlantID, vPlantTypeID, False)
 
         If cbLists.ComboBox.SelectedValue = 1 Then
             refreshListContentListview()

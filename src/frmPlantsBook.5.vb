@@ -293,11 +293,19 @@ Partial Public Class frmPlantsBook
 
     End Sub
 
+    ''' <summary>The catalogue's and the board's list combos offer the lists as they now are.</summary>
+    Private Sub refreshListsComboBoxes()
+        fillComboBoxWithDB(cbAddToList, "tblLists", "fListID", "fLabel", -1, "", "")
+        Dim boardListID As Integer = If(IsSelectedValueValid(formSender.cbLists.ComboBox.SelectedValue), formSender.cbLists.ComboBox.SelectedValue, -1)
+        fillComboBoxWithDB(formSender.cbLists.ComboBox, "tblLists", "fListID", "fLabel", boardListID, "", "")
+        formSender.refreshListContentListview()
+    End Sub
+
     Private Sub butAddList_Click(sender As Object, e As EventArgs) Handles butAddList.Click
 
         Dim vNewListID As Integer = tblList_New()
 
-        If vNewListID > 0 Then refreshListListview(vNewListID)
+        If vNewListID > 0 Then refreshListListview(vNewListID) : refreshListsComboBoxes()
 
     End Sub
 
@@ -306,7 +314,7 @@ Partial Public Class frmPlantsBook
         If Not tvLists.SelectedNode Is Nothing Then
 
             If tvLists.SelectedNode.Tag.ToString.Substring(0, 1) = "L" Then
-                If tblList_Delete(tvLists.SelectedNode.Tag.ToString.Substring(1), tvLists.SelectedNode.Text) = 0 Then refreshListListview()
+                If tblList_Delete(tvLists.SelectedNode.Tag.ToString.Substring(1), tvLists.SelectedNode.Text) = 0 Then refreshListListview() : refreshListsComboBoxes()
             Else
                 MsgBox("Veuillez sélectionner une liste", MsgBoxStyle.Exclamation)
             End If
@@ -319,7 +327,7 @@ Partial Public Class frmPlantsBook
         If Not tvLists.SelectedNode Is Nothing Then
 
             If tvLists.SelectedNode.Tag.ToString.Substring(0, 1) = "L" Then
-                If tblList_Rename(tvLists.SelectedNode.Tag.ToString.Substring(1), tvLists.SelectedNode.Text) > 0 Then refreshListListview(tvLists.SelectedNode.Tag.ToString.Substring(1))
+                If tblList_Rename(tvLists.SelectedNode.Tag.ToString.Substring(1), tvLists.SelectedNode.Text) > 0 Then refreshListListview(tvLists.SelectedNode.Tag.ToString.Substring(1)) : refreshListsComboBoxes()
             Else
                 MsgBox("Veuillez sélectionner une liste", MsgBoxStyle.Exclamation)
             End If
@@ -332,7 +340,7 @@ Partial Public Class frmPlantsBook
         If Not tvLists.SelectedNode Is Nothing Then
             If tvLists.SelectedNode.Tag.ToString.Substring(0, 1) = "P" Then
                 ' The node is removed only when the delete succeeded; the tree is not rebuilt.
-                If executeQuery("Retrait d'une variété d'une liste", "DELETE FROM tblListsPlants WHERE fListPlantID=" & CInt(tvLists.SelectedNode.Tag.ToString.Substring(1)) & ";", Nothing) = True Then tvLists.SelectedNode.Remove()
+                If executeQuery("Retrait d'une variété d'une liste", "DELETE FROM tblListsPlants WHERE fListPlantID=" & CInt(tvLists.SelectedNode.Tag.ToString.Substring(1)) & ";", Nothing) = True Then tvLists.SelectedNode.Remove() : formSender.refreshListContentListview()
             Else
                 MsgBox("Veuillez sélectionner une variété", MsgBoxStyle.Exclamation)
             End If

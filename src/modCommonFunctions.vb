@@ -404,7 +404,7 @@ Module modCommonFunctions
         Dim test As Image = Nothing
         Dim isValid As Boolean = False
         Try
-            ' Only OutOfMemoryException is caught, so a missing file or a denied access still
+            ' Only a file that is no image is caught, so a missing file or a denied access still
             ' throws to the caller.
             Using newImage As New System.IO.FileStream(fileName, System.IO.FileMode.Open)
                 test = Image.FromStream(newImage)
@@ -415,6 +415,9 @@ Module modCommonFunctions
             ' if the file does not have a valid image format or
             ' GDI+ does not support the pixel format of the file.
 
+            isValid = False
+        Catch ex As ArgumentException
+            ' Image.FromStream throws an ArgumentException for a stream that holds no image.
             isValid = False
         Finally
             If test IsNot Nothing Then

@@ -225,4 +225,27 @@ Public Class BoardTests
         Assert.Equal(1, getRowsCount("tblTasks"))
     End Sub
 
+    <Fact>
+    Public Sub AssociationsInContactLeaveOutTheRestOfTheBed()
+        CreateGardenWithBed()
+        executeQuery("strips", "UPDATE tblSeasonsBeds SET fCultivationLayoutID=1;")
+        executeQuery("varieties", "INSERT INTO tblPlants(fPlantID, fPlantTypeID, fSupplierID, fInStock, fSpaceBetweenRows, fSpaceBetweenPlants, fLabel_fr) VALUES(2, 2, 1, False, 25, 5, 'Carotte de Nantes'), (3, 4, 1, False, 40, 10, 'Haricot vert');")
+        Dim newBed As New Bed(BedID)
+        newBed.SetLayout(currentSeasonID)
+        ' Tomato beside carrot (good), carrot beside bean; tomato and bean (bad) apart
+        newBed.AddCultivation(1, 5, 1, 1)
+        newBed.AddCultivation(2, 2, 1, 2)
+        newBed.AddCultivation(3, 4, 1, 3)
+        Using board As New frmBoard
+            board.Show()
+            Dim colours = Function() Rows(board).OrderBy(Function(r) CInt(r.SubItems(1).Text)).Select(Function(r) r.ForeColor).ToArray()
+            board.cbShowAssociation.SelectedIndex = 2
+            Assert.Equal({Color.Green, Color.Green, Color.Black}, colours())
+            board.cbShowAssociation.SelectedIndex = 1
+            Assert.Equal({Color.Red, Color.Green, Color.Red}, colours())
+            board.cbShowAssociation.SelectedIndex = 2
+            Assert.Equal({Color.Green, Color.Green, Color.Black}, colours())
+        End Using
+    End Sub
+
 End Class

@@ -83,4 +83,11 @@ Public Class CatalogueTests
         Assert.Equal({"La variété a été ajoutée à la planche.", "La vaiété a été ajoutée à votre liste."}, Dialogs.Shown.ToArray())
     End Sub
 
+    <Fact>
+    Public Sub AFileThatIsNoPictureIsNotTakenAsASpeciesPicture()
+        Dim notAPicture = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(notAPicture, "pas une image")
+        Assert.False(IsValidImage(notAPicture))
+    End Sub
+
 End Class

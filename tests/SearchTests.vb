@@ -7,11 +7,13 @@ Public Class SearchTests
     End Sub
 
     <Fact>
-    Public Sub SearchByLabelIgnoresCase()
-        CreateGardenWithBed()
+    Public Sub SearchByLabelIgnoresCaseAndTheSelectedCultivation()
+        Dim newBed = CreateGardenWithBed()
         AddVariety()
+        newBed.AddCultivation(1, 5, 10)
         Using board As New frmBoard
             board.Show()
+            board.lvCultivations.Items(0).Selected = True
             board.mnuSearchCriteria.PerformClick()
             Dim search = Application.OpenForms.OfType(Of frmSearch).Single()
             search.chkOnLabel.Checked = True
@@ -33,6 +35,43 @@ Public Class SearchTests
             Dim labels = AllNodes(book.tvPlants.Nodes).Select(Function(n) n.Text).ToList()
             Assert.Contains("Tomate Émeraude", labels)
             Assert.DoesNotContain("Tomate Coeur de boeuf", labels)
+        End Using
+    End Sub
+
+    ''' <summary>The system's context-menu message, as a right click sends it: the control opens its menu.</summary>
+    Private Shared Sub RightClick(target As Control)
+        Dim contextMenu = Message.Create(target.Handle, &H7B, target.Handle, New IntPtr(-1))
+        GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {contextMenu})
+    End Sub
+
+    <Fact>
+    Public Sub TheListsMenuActsOnTheSearchResult()
+        Dim newBed = CreateGardenWithBed()
+        AddVariety()
+        executeQuery("listed", "INSERT INTO tblListsPlants(fListID, fPlantID, fTimelineID) VALUES(1, 1, 5);")
+        Using board As New frmBoard
+            board.Show()
+            board.lvListContent.Items(0).Selected = True
+            board.mnuSearchCriteria.PerformClick()
+            Dim search = Application.OpenForms.OfType(Of frmSearch).Single()
+            search.chkOnLabel.Checked = True
+            search.txtOnLabel.Text = "Émeraude"
+            search.butOK.PerformClick()
+            board.lvSearchContent.Items(0).Selected = True
+
+            RightClick(board.lvSearchContent)
+            board.mnuListsContentLV_copyToSelectedBed.PerformClick()
+            Assert.Equal(1, getRowsCount("tblCultivations", "fPlantID=2"))
+            ' A result moved to the bed is taken from no list
+            RightClick(board.lvSearchContent)
+            board.mnuListsContentLV_moveToSelectedBed.PerformClick()
+            Assert.Equal(2, getRowsCount("tblCultivations", "fPlantID=2"))
+            Assert.Equal(1, getRowsCount("tblTimelines", "fTimelineID=6"))
+            Assert.Equal(1, getRowsCount("tblListsPlants"))
+
+            RightClick(board.lvSearchContent)
+            board.mnuListsContentLV_ShowPlantDetail.PerformClick()
+            Assert.Equal("Tomate Émeraude", Application.OpenForms.OfType(Of frmPlantsBook).Single().txtLabel.Text)
         End Using
     End Sub
 
