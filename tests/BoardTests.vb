@@ -36,12 +36,8 @@ Public Class BoardTests
 
     <Fact>
     Public Sub DroppingACultivationOnARowPutsItAtThatLocation()
-        CreateGardenWithBed()
-        executeQuery("grid", "UPDATE tblSeasonsBeds SET fCultivationLayoutID=3, fRowsCount=1, fColumnsCount=2;")
-        Dim newBed As New Bed(BedID)
-        newBed.SetLayout(currentSeasonID)
-        Dim first As Integer = newBed.AddCultivation(1, 5, 0, 1)
-        Dim second As Integer = newBed.AddCultivation(1, 5, 0, 2)
+        Dim cultivations = CreateGridWithTwoCultivations()
+        Dim first As Integer = cultivations(0), second As Integer = cultivations(1)
 
         Using board As New frmBoard
             board.Show()
@@ -187,13 +183,10 @@ Public Class BoardTests
 
     <Fact>
     Public Sub APastedCultivationHighlightsNoOther()
-        CreateGardenWithBed()
-        executeQuery("grid", "UPDATE tblSeasonsBeds SET fCultivationLayoutID=3, fRowsCount=1, fColumnsCount=2;")
-        Dim newBed As New Bed(BedID)
-        newBed.SetLayout(currentSeasonID)
+        Dim cultivations = CreateGridWithTwoCultivations()
         ' The first cultivation has the bed's number
-        Assert.Equal(BedID, newBed.AddCultivation(1, 5, 0, 1))
-        Dim second As Integer = newBed.AddCultivation(1, 5, 0, 2)
+        Assert.Equal(BedID, cultivations(0))
+        Dim second As Integer = cultivations(1)
         Using board As New frmBoard
             board.Show()
             Dim row = Rows(board).Single(Function(r) r.SubItems(31).Text = second.ToString)

@@ -2,18 +2,10 @@
 Public Class EngineTests
     Inherits FormTest
 
-    Private Shared Function Texts(items As ListView.ListViewItemCollection) As String()
-        Return items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
-    End Function
-
     <Fact>
     Public Sub MovingACultivationUpSwapsItWithTheOneAbove()
-        CreateGardenWithBed()
-        executeQuery("grid", "UPDATE tblSeasonsBeds SET fCultivationLayoutID=3, fRowsCount=1, fColumnsCount=2;")
-        Dim newBed As New Bed(BedID)
-        newBed.SetLayout(currentSeasonID)
-        Dim first As Integer = newBed.AddCultivation(1, 5, 0, 1)
-        Dim second As Integer = newBed.AddCultivation(1, 5, 0, 2)
+        Dim cultivations = CreateGridWithTwoCultivations()
+        Dim first As Integer = cultivations(0), second As Integer = cultivations(1)
         Using board As New frmBoard
             board.Show()
             board.lvCultivations.Items.Cast(Of ListViewItem).Single(Function(r) r.SubItems(31).Text = second.ToString).Selected = True
@@ -21,27 +13,6 @@ Public Class EngineTests
         End Using
         Assert.Equal(2, getFieldValue("tblCultivations", "fCultivationID", first, "fLocationNumber"))
         Assert.Equal(1, getFieldValue("tblCultivations", "fCultivationID", second, "fLocationNumber"))
-    End Sub
-
-    <Fact>
-    Public Sub ADeletedGroupsNumberAndSpeciesAreNotGivenToANewGroup()
-        StartOnNewDatabase()
-        executeQuery("groups", "INSERT INTO tblGroups(fLabel) VALUES('Fruits'), ('Racines');")
-        executeQuery("members", "INSERT INTO tblGroupsPlantsTypes(fGroupID, fPlantTypeID) VALUES(1, 1), (2, 2);")
-        Using groups As New frmGroups
-            groups.Show()
-            groups.cbGroup.ComboBox.SelectedValue = 2
-            Dialogs.Answer(DialogResult.Yes)
-            groups.butDeleteGroup.PerformClick()
-            Dialogs.Answer("Salades")
-            groups.butAddGroup.PerformClick()
-            Dim added = groups.cbGroup.ComboBox.SelectedValue
-            Assert.Equal(3, added)
-            groups.cbGroup.ComboBox.SelectedValue = 1
-            groups.cbGroup.ComboBox.SelectedValue = added
-            Assert.Empty(groups.lvGroupItems.Items)
-        End Using
-        Assert.Equal(0, getRowsCount("tblGroupsPlantsTypes", "fGroupID=2"))
     End Sub
 
     <Fact>

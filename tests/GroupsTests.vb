@@ -1,11 +1,16 @@
 Public Class GroupsTests
     Inherits FormTest
 
-    <Fact>
-    Public Sub PickingAGroupShowsItsSpeciesAndTheirAssociations()
+    ''' <summary>Group 1, the fruits, holds the tomato; group 2, the roots, the carrot.</summary>
+    Private Shared Sub StartWithTwoGroups()
         StartOnNewDatabase()
         executeQuery("groups", "INSERT INTO tblGroups(fLabel) VALUES('Fruits'), ('Racines');")
         executeQuery("members", "INSERT INTO tblGroupsPlantsTypes(fGroupID, fPlantTypeID) VALUES(1, 1), (2, 2);")
+    End Sub
+
+    <Fact>
+    Public Sub PickingAGroupShowsItsSpeciesAndTheirAssociations()
+        StartWithTwoGroups()
         Using groups As New frmGroups
             groups.Show()
             groups.cbGroup.ComboBox.SelectedValue = 2
@@ -23,9 +28,7 @@ Public Class GroupsTests
 
     <Fact>
     Public Sub RenamingOrDeletingAGroupKeepsTheShownGroupsSpeciesAndColours()
-        StartOnNewDatabase()
-        executeQuery("groups", "INSERT INTO tblGroups(fLabel) VALUES('Fruits'), ('Racines');")
-        executeQuery("members", "INSERT INTO tblGroupsPlantsTypes(fGroupID, fPlantTypeID) VALUES(1, 1), (2, 2);")
+        StartWithTwoGroups()
         Using groups As New frmGroups
             groups.Show()
             groups.cbGroup.ComboBox.SelectedValue = 1
@@ -38,6 +41,26 @@ Public Class GroupsTests
             Assert.Equal("Racines", groups.cbGroup.Text)
             Assert.Equal({"Carotte"}, groups.lvGroupItems.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
         End Using
+    End Sub
+
+
+    <Fact>
+    Public Sub ADeletedGroupsNumberAndSpeciesAreNotGivenToANewGroup()
+        StartWithTwoGroups()
+        Using groups As New frmGroups
+            groups.Show()
+            groups.cbGroup.ComboBox.SelectedValue = 2
+            Dialogs.Answer(DialogResult.Yes)
+            groups.butDeleteGroup.PerformClick()
+            Dialogs.Answer("Salades")
+            groups.butAddGroup.PerformClick()
+            Dim added = groups.cbGroup.ComboBox.SelectedValue
+            Assert.Equal(3, added)
+            groups.cbGroup.ComboBox.SelectedValue = 1
+            groups.cbGroup.ComboBox.SelectedValue = added
+            Assert.Empty(groups.lvGroupItems.Items)
+        End Using
+        Assert.Equal(0, getRowsCount("tblGroupsPlantsTypes", "fGroupID=2"))
     End Sub
 
 End Class

@@ -2,10 +2,6 @@
 Public Class ListsTests
     Inherits FormTest
 
-    Private Shared Function Labels(items As ListView.ListViewItemCollection) As String()
-        Return items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
-    End Function
-
     Private Shared Function ListLabels(combo As ComboBox) As String()
         Return combo.Items.Cast(Of DataRowView).Select(Function(r) CStr(r("fLabel"))).ToArray()
     End Function

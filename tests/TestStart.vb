@@ -34,6 +34,15 @@ Module TestGarden
         Return newBed
     End Function
 
+    ''' <summary>The bed as a grid of one row of two cells, a tomato in each; returns their IDs.</summary>
+    Public Function CreateGridWithTwoCultivations() As Integer()
+        CreateGardenWithBed()
+        executeQuery("grid", "UPDATE tblSeasonsBeds SET fCultivationLayoutID=3, fRowsCount=1, fColumnsCount=2;")
+        Dim newBed As New Bed(BedID)
+        newBed.SetLayout(currentSeasonID)
+        Return {newBed.AddCultivation(1, 5, 0, 1), newBed.AddCultivation(1, 5, 0, 2)}
+    End Function
+
 End Module
 
 ''' <summary>
