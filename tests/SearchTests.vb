@@ -6,6 +6,15 @@ Public Class SearchTests
         executeQuery("calendar", "INSERT INTO tblTimelines(fTimelineID, fPlantID, fTemplate, fClimateID, fAreaTypeID, fSeedingProcessID) VALUES(6, 2, True, 1, 1, 1);")
     End Sub
 
+    ''' <summary>A search of the board on a variety's label, through the search window.</summary>
+    Private Shared Sub SearchByLabel(board As frmBoard, label As String)
+        board.mnuSearchCriteria.PerformClick()
+        Dim search = Application.OpenForms.OfType(Of frmSearch).Single()
+        search.chkOnLabel.Checked = True
+        search.txtOnLabel.Text = label
+        search.butOK.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub SearchByLabelIgnoresCaseAndTheSelectedCultivation()
         Dim newBed = CreateGardenWithBed()
@@ -14,11 +23,7 @@ Public Class SearchTests
         Using board As New frmBoard
             board.Show()
             board.lvCultivations.Items(0).Selected = True
-            board.mnuSearchCriteria.PerformClick()
-            Dim search = Application.OpenForms.OfType(Of frmSearch).Single()
-            search.chkOnLabel.Checked = True
-            search.txtOnLabel.Text = "ÉMERAUDE"
-            search.butOK.PerformClick()
+            SearchByLabel(board, "ÉMERAUDE")
             Assert.Equal({"Tomate Émeraude"}, board.lvSearchContent.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
         End Using
         Assert.Empty(Dialogs.Shown)
@@ -46,17 +51,13 @@ Public Class SearchTests
 
     <Fact>
     Public Sub TheListsMenuActsOnTheSearchResult()
-        Dim newBed = CreateGardenWithBed()
+        CreateGardenWithBed()
         AddVariety()
         executeQuery("listed", "INSERT INTO tblListsPlants(fListID, fPlantID, fTimelineID) VALUES(1, 1, 5);")
         Using board As New frmBoard
             board.Show()
             board.lvListContent.Items(0).Selected = True
-            board.mnuSearchCriteria.PerformClick()
-            Dim search = Application.OpenForms.OfType(Of frmSearch).Single()
-            search.chkOnLabel.Checked = True
-            search.txtOnLabel.Text = "Émeraude"
-            search.butOK.PerformClick()
+            SearchByLabel(board, "Émeraude")
             board.lvSearchContent.Items(0).Selected = True
 
             RightClick(board.lvSearchContent)
