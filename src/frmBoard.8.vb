@@ -226,7 +226,8 @@ Partial Public Class frmBoard
     End Sub
 
     Private Sub mnuListsContentLV_Remove_Click(sender As Object, e As EventArgs) Handles mnuListsContentLV_Remove.Click
-        If lvListContent.SelectedItems.Count > 0 Then
+        ' A search result belongs to no list
+        If lvListContent.SelectedItems.Count > 0 And cmsListsContentListview.SourceControl IsNot lvSearchContent Then
 
             For i As Integer = 0 To lvListContent.SelectedItems.Count - 1
 

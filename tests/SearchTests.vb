@@ -56,9 +56,18 @@ Public Class SearchTests
         executeQuery("listed", "INSERT INTO tblListsPlants(fListID, fPlantID, fTimelineID) VALUES(1, 1, 5);")
         Using board As New frmBoard
             board.Show()
+            board.tcBottom.SelectedTab = board.TabPage3
             board.lvListContent.Items(0).Selected = True
             SearchByLabel(board, "Émeraude")
             board.lvSearchContent.Items(0).Selected = True
+
+            ' A search result is in no list: the entry selected on the hidden lists tab stays
+            Dialogs.Answer(DialogResult.OK)
+            RightClick(board.lvSearchContent)
+            board.mnuListsContentLV_Remove.PerformClick()
+            Assert.Equal({"Aucun élément sélectionné"}, Dialogs.Shown.ToArray())
+            Assert.Equal(1, getRowsCount("tblListsPlants"))
+            Assert.Equal(1, getRowsCount("tblTimelines", "fTimelineID=5"))
 
             RightClick(board.lvSearchContent)
             board.mnuListsContentLV_copyToSelectedBed.PerformClick()
