@@ -254,6 +254,7 @@ Public Class Area
         End If
 
         penBed = New Pen(Color.DimGray, 1)
+        penBorder.Dispose()
         penBorder = New Pen(Color.LightGray, 1)
         penCell = New Pen(Color.BlueViolet, 1)
         penDistance = New Pen(Brushes.Orange, 1)
@@ -287,11 +288,11 @@ Public Class Area
                     intY_Row = 0
 
                     For Each objColumn In objBed.Columns
-                        grfDC.DrawRectangle(penBorder, (objBed.X + intX_Column) * decRatio, objBed.Y * decRatio, objColumn.Length * decRatio, objBed.Width * decRatio)
+                        grfDC.DrawRectangle(penBorder, (objBed.X - pOffsetX + intX_Column) * decRatio, (objBed.Y - pOffsetY) * decRatio, objColumn.Length * decRatio, objBed.Width * decRatio)
                         intX_Column += objColumn.Length
                     Next
                     For Each objRow In objBed.Rows
-                        grfDC.DrawRectangle(penBorder, objBed.X * decRatio, (objBed.Y + intY_Row) * decRatio, objBed.Length * decRatio, objRow.Width * decRatio)
+                        grfDC.DrawRectangle(penBorder, (objBed.X - pOffsetX) * decRatio, (objBed.Y - pOffsetY + intY_Row) * decRatio, objBed.Length * decRatio, objRow.Width * decRatio)
                         intY_Row += objRow.Width
                     Next
                 End If
@@ -306,7 +307,7 @@ Public Class Area
                     If pGridSpace > 0 Then
                         grfDC.DrawRectangle(Pens.Blue, rctBed)
                     Else
-                        grfDC.FillRectangle(New SolidBrush(Color.AliceBlue), rctBed)
+                        grfDC.FillRectangle(Brushes.AliceBlue, rctBed)
                         grfDC.DrawRectangle(Pens.Gray, rctBed)
                     End If
                 Else
@@ -315,7 +316,7 @@ Public Class Area
                     If pGridSpace > 0 Then
                         grfDC.DrawEllipse(Pens.Blue, rctBed)
                     Else
-                        grfDC.FillEllipse(New SolidBrush(Color.AliceBlue), rctBed)
+                        grfDC.FillEllipse(Brushes.AliceBlue, rctBed)
                         grfDC.DrawEllipse(Pens.Gray, rctBed)
                     End If
                 End If
@@ -344,12 +345,12 @@ Public Class Area
                     formatDistance.FormatFlags = StringFormatFlags.DirectionVertical
 
                     'Distance for the length
-                    grfDC.DrawLine(penDistance, objBed.X * decRatio, (objBed.Y + objBed.Width) * decRatio - distanceLineOffset, (objBed.X + objBed.Length) * decRatio, (objBed.Y + objBed.Width) * decRatio - distanceLineOffset)
-                    grfDC.DrawString(objBed.Length, fntDistance, sldbrDistance, (objBed.X + objBed.Length / 2) * decRatio - 18, (objBed.Y + objBed.Width) * decRatio - distanceLineOffset - 18)
+                    grfDC.DrawLine(penDistance, (objBed.X - pOffsetX) * decRatio, (objBed.Y - pOffsetY + objBed.Width) * decRatio - distanceLineOffset, (objBed.X - pOffsetX + objBed.Length) * decRatio, (objBed.Y - pOffsetY + objBed.Width) * decRatio - distanceLineOffset)
+                    grfDC.DrawString(objBed.Length, fntDistance, sldbrDistance, (objBed.X - pOffsetX + objBed.Length / 2) * decRatio - 18, (objBed.Y - pOffsetY + objBed.Width) * decRatio - distanceLineOffset - 18)
 
                     'Distance for the width
-                    grfDC.DrawLine(penDistance, (objBed.X + objBed.Length) * decRatio - distanceLineOffset, objBed.Y * decRatio, (objBed.X + objBed.Length) * decRatio - distanceLineOffset, (objBed.Y + objBed.Width) * decRatio)
-                    grfDC.DrawString(objBed.Width, fntDistance, sldbrDistance, (objBed.X + objBed.Length) * decRatio - distanceLineOffset - 18, (objBed.Y + objBed.Width / 2) * decRatio - 18, formatDistance)
+                    grfDC.DrawLine(penDistance, (objBed.X - pOffsetX + objBed.Length) * decRatio - distanceLineOffset, (objBed.Y - pOffsetY) * decRatio, (objBed.X - pOffsetX + objBed.Length) * decRatio - distanceLineOffset, (objBed.Y - pOffsetY + objBed.Width) * decRatio)
+                    grfDC.DrawString(objBed.Width, fntDistance, sldbrDistance, (objBed.X - pOffsetX + objBed.Length) * decRatio - distanceLineOffset - 18, (objBed.Y - pOffsetY + objBed.Width / 2) * decRatio - 18, formatDistance)
                 End If
             End If
 
@@ -372,8 +373,8 @@ Public Class Area
                         End If
 
                         If intWidthForCultivation > defaultCultivationIconSize Then intWidthForCultivation = defaultCultivationIconSize
-                        intIconPos = ((objBed.Y + (objBed.Width / 2)) * decRatio) - ((intWidthForCultivation * iPlannedPlantTypesList.Count) / 2)
-                        intX = ((objBed.X + (objBed.Length / 2)) * decRatio) - (intWidthForCultivation / 2)
+                        intIconPos = ((objBed.Y - pOffsetY + (objBed.Width / 2)) * decRatio) - ((intWidthForCultivation * iPlannedPlantTypesList.Count) / 2)
+                        intX = ((objBed.X - pOffsetX + (objBed.Length / 2)) * decRatio) - (intWidthForCultivation / 2)
                     Else
                         If iPlannedPlantTypesList.Count > 0 Then
                             intWidthForCultivation = (objBed.Length * decRatio) / iPlannedPlantTypesList.Count
@@ -382,8 +383,8 @@ Public Class Area
                         End If
 
                         If intWidthForCultivation > defaultCultivationIconSize Then intWidthForCultivation = defaultCultivationIconSize
-                        intIconPos = ((objBed.X + (objBed.Length / 2)) * decRatio) - ((intWidthForCultivation * iPlannedPlantTypesList.Count) / 2)
-                        intY = ((objBed.Y + (objBed.Width / 2)) * decRatio) - (intWidthForCultivation / 2)
+                        intIconPos = ((objBed.X - pOffsetX + (objBed.Length / 2)) * decRatio) - ((intWidthForCultivation * iPlannedPlantTypesList.Count) / 2)
+                        intY = ((objBed.Y - pOffsetY + (objBed.Width / 2)) * decRatio) - (intWidthForCultivation / 2)
                     End If
 
                     For Each iPlantType In iPlannedPlantTypesList
@@ -408,6 +409,7 @@ Public Class Area
                         End Try
 
                         grfDC.DrawImage(bmpImage, rctImage)
+                        bmpImage.Dispose()
 
                         'If the querry finds a result, then draw a smaller ok icon to show that the cultivation planning option is OK (meanning at least one as been planned for this plant type)
                         'Get the number of cultivation
@@ -430,6 +432,7 @@ Public Class Area
                                 bmpImage = My.Resources.notok
                             End If
                             grfDC.DrawImage(bmpImage, rctImage)
+                            bmpImage.Dispose()
                         End If
 
                         ' Box helpers hold the icon rectangles in bitmap pixels so GetBoxHelper
@@ -458,7 +461,7 @@ Public Class Area
             End If
 
             'Only if needed, show the label of the bed
-            If pShowBedLabel Then grfDC.DrawString(objBed.Label, fntLabel, sldbrLabel, Convert.ToInt32(objBed.X * decRatio), Convert.ToInt32(objBed.Y * decRatio))
+            If pShowBedLabel Then grfDC.DrawString(objBed.Label, fntLabel, sldbrLabel, Convert.ToInt32((objBed.X - pOffsetX) * decRatio), Convert.ToInt32((objBed.Y - pOffsetY) * decRatio))
         Next
 
         'Show the situation, if this is the main window (and not the list of beds dialog)
@@ -474,6 +477,18 @@ Public Class Area
 
             grfDC.DrawRectangle(penCell, boxSituationalView)
         End If
+
+        If penGrid IsNot Nothing Then penGrid.Dispose()
+        penBed.Dispose()
+        penBorder.Dispose()
+        penCell.Dispose()
+        penDistance.Dispose()
+        fntDistance.Dispose()
+        sldbrDistance.Dispose()
+        formatDistance.Dispose()
+        fntLabel.Dispose()
+        sldbrLabel.Dispose()
+        grfDC.Dispose()
 
         Return bmpBitmap
     End Function
