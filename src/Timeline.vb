@@ -135,6 +135,7 @@ Public Class Timeline
                 Else
                     Backcolor = DefaultBackcolor
                 End If
+                objReader.Close()
 
                 Dim objTimelinePeriod As New TimelinePeriod(intPeriodNumber, SowingCode, ActivityCode, Backcolor)
                 colTimelinePeriods.Add(objTimelinePeriod)
