@@ -36,6 +36,10 @@ Partial Public Class frmBoard
                     MsgBox("Le nombre maximum est 9", MsgBoxStyle.Exclamation)
                     Exit Sub
                 End If
+                If CDbl(txtLayoutColCount.Text) <> Int(CDbl(txtLayoutColCount.Text)) Or CDbl(txtLayoutRowsCount.Text) <> Int(CDbl(txtLayoutRowsCount.Text)) Then
+                    MsgBox("Le nombre de lignes et de colonnes doit être un nombre entier", MsgBoxStyle.Exclamation)
+                    Exit Sub
+                End If
             End If
             ' Neither radio button checked leaves fPlannedOption at 0; plant types give 1; a group
             ' gives 2 plus its ID.
@@ -75,7 +79,7 @@ Partial Public Class frmBoard
             ' The row and column counts are written only for layout 3; other layouts leave the
             ' stored counts as they were.
             If newLayoutID = 3 Then
-                executeQuery("Mise à jour disposition planche", "UPDATE tblSeasonsBeds SET fRowsCount=" & txtLayoutRowsCount.Text & ", fColumnsCount=" & txtLayoutColCount.Text & " WHERE fBedID=" & selectedBed.ID & " AND fSeasonID=" & currentSeasonID & ";", Nothing)
+                executeQuery("Mise à jour disposition planche", "UPDATE tblSeasonsBeds SET fRowsCount=" & CInt(txtLayoutRowsCount.Text) & ", fColumnsCount=" & CInt(txtLayoutColCount.Text) & " WHERE fBedID=" & selectedBed.ID & " AND fSeasonID=" & currentSeasonID & ";", Nothing)
             End If
             If refreshNeeded = True Then
                 'Update cultivations locations
