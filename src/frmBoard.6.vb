@@ -258,7 +258,9 @@ Partial Public Class frmBoard
     ''' at the next repaint. Both fields stay Nothing until the first Paint.
     ''' </summary>
     Private Sub frmBoard_Paint(sender As Object, e As PaintEventArgs) Handles MyBase.Paint
+        If Me.gBedDrawing IsNot Nothing Then Me.gBedDrawing.Dispose()
         Me.gBedDrawing = Me.drawingZoneBed.CreateGraphics()
+        If Me.gAreaDrawing IsNot Nothing Then Me.gAreaDrawing.Dispose()
         Me.gAreaDrawing = Me.drawingZoneArea.CreateGraphics()
     End Sub
 
