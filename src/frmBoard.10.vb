@@ -496,9 +496,9 @@ Partial Public Class frmBoard
         If lvCultivations.SelectedItems.Count > 0 Then
             Dim cultivationids As New List(Of Integer)
             For Each currentItem As ListViewItem In lvCultivations.SelectedItems
-                ' Only selected cultivations of the selected bed are highlighted; selectedBed must
-                ' be set whenever items are selected. An empty selection triggers no redraw.
-                If currentItem.Group.Tag = selectedBed.ID Then
+                ' Only selected cultivations of the selected bed are highlighted, none when no bed
+                ' is selected. An empty selection triggers no redraw.
+                If selectedBed IsNot Nothing AndAlso currentItem.Group.Tag = selectedBed.ID Then
                     cultivationids.Add(CInt(currentItem.SubItems(31).Text))
                 End If
             Next

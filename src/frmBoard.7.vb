@@ -105,7 +105,7 @@ Partial Public Class frmBoard
             If Not lEffectedBeds.Contains(lBedID) Then lEffectedBeds.Add(lBedID)
             If pSuperpose Then
                ' The last MoveCultivation argument is False for cut and True for copy. Superpose
-               ' targets the selected row's slot, while insert always passes slot 1.
+               ' and insert both target the selected row's slot.
                If cultivationsClipboard(0) = 1 Then '1 = CUT
                   lNewBed.MoveCultivation(cultivationsClipboard(i), CInt(lNumberReference), 1, True, False)
                Else
@@ -113,9 +113,9 @@ Partial Public Class frmBoard
                End If
             Else
                If cultivationsClipboard(0) = 1 Then '1 = CUT
-                  lNewBed.MoveCultivation(cultivationsClipboard(i), 1, 1, False, False)
+                  lNewBed.MoveCultivation(cultivationsClipboard(i), CInt(lNumberReference), 1, False, False)
                Else
-                  lNewBed.MoveCultivation(cultivationsClipboard(i), 1, 1, False, True)
+                  lNewBed.MoveCultivation(cultivationsClipboard(i), CInt(lNumberReference), 1, False, True)
                End If
             End If
          Next
@@ -307,7 +307,7 @@ Partial Public Class frmBoard
             For i = 0 To lvCultivations.SelectedItems.Count - 1
                ' This records whether the bed currently drawn was a source of the drag, so it is
                ' redrawn even when the drop lands on another bed.
-               If lvCultivations.SelectedItems(i).Group.Tag = selectedBed.ID Then lBedAffectedByCopy = True
+               If Not selectedBed Is Nothing AndAlso lvCultivations.SelectedItems(i).Group.Tag = selectedBed.ID Then lBedAffectedByCopy = True
                If Not lEffectedBeds.Contains(lvCultivations.SelectedItems(i).Group.Tag) Then lEffectedBeds.Add(lvCultivations.SelectedItems(i).Group.Tag)
                Dim lCultivationID As Integer = lvCultivations.SelectedItems(i).SubItems(31).Text
                Dim lNumber As Integer = 1
@@ -360,7 +360,7 @@ Partial Public Class frmBoard
          drawArea()
 
          'if selectedBed has been affected, draaw it
-         If lBedAffectedByCopy Or lTarget.ID = selectedBed.ID Then
+         If lBedAffectedByCopy Or (Not selectedBed Is Nothing AndAlso lTarget.ID = selectedBed.ID) Then
             selectedBed.SetLayout(currentSeasonID, -1)
             selectedBed.Populate(currentSeasonID, False, False)
             drawBed(Nothing)
