@@ -319,13 +319,13 @@ Partial Public Class frmBoard
     End Sub
 
     Private Sub mnuCultivationLV_showBed_Click(sender As Object, e As EventArgs) Handles mnuCultivationLV_showBed.Click
-        ' SelectedItems(0) requires at least one selected item. Group.Tag holds the bed ID.
-        cbBeds.ComboBox.SelectedValue = lvCultivations.SelectedItems(0).Group.Tag
+        ' With no selected item nothing is shown. Group.Tag holds the bed ID.
+        If lvCultivations.SelectedItems.Count > 0 Then cbBeds.ComboBox.SelectedValue = lvCultivations.SelectedItems(0).Group.Tag
     End Sub
 
     Private Sub mnuCultivationLV_addCultivation_Click(sender As Object, e As EventArgs) Handles mnuCultivationLV_addCultivation.Click
         ' The bed is switched first so that the add button works on the bed of the clicked group.
-        If selectedBed.ID <> lvCultivations.SelectedItems(0).Group.Tag Then selectBed(CInt(lvCultivations.SelectedItems(0).Group.Tag))
+        If lvCultivations.SelectedItems.Count > 0 AndAlso selectedBed.ID <> lvCultivations.SelectedItems(0).Group.Tag Then selectBed(CInt(lvCultivations.SelectedItems(0).Group.Tag))
         butAddPlant.PerformClick()
     End Sub
 
