@@ -134,7 +134,7 @@ Public Class frmEditTable
         End If
         ' lblID holds the record state: "-1" is a new unsaved record, "0" follows a delete, and
         ' any other number is the ID shown.
-        If lblID.Text = "-1" Then
+        If lblID.Text = "-1" OrElse lblID.Text = "0" Then
             ' A new record is first inserted with only its ID. The UPDATE below then fills its
             ' fields the same way as for an existing record.
             Dim lNewID As Integer = getNewID(pTable, pField_ID_Name, 1, 1)
