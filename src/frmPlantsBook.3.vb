@@ -123,7 +123,7 @@ Partial Public Class frmPlantsBook
                     Catch ex As Exception
                         ' The species row is already inserted at this point. After the message,
                         ' execution continues and the method still returns True.
-                        MsgBox("Une erreur est survenue (" & ex.Message & ") . L'opération a été arrêtée.", vbCritical)
+                        MsgBox("Une erreur est survenue (" & ex.Message & ") lors de la copie de l'icône. L'espèce a été enregistrée sans icône.", vbCritical)
                     Finally
                         reloadImageList()
                         showPicture(-1)
