@@ -140,9 +140,9 @@ Partial Public Class frmPlantsBook
                         Dim newCultivationID As Integer
                         ' When no cell is chosen, cell 1 is used.
                         If Not Me.cbAddToBedCell.SelectedItem Is Nothing Then
-                            newCultivationID = addToBed.AddCultivation(CInt(Me.txtID.Text), selectedTimelineID, CInt(Me.txtAddToQuantities.Text), CInt(Me.cbAddToBedCell.SelectedItem))
+                            newCultivationID = addToBed.AddCultivation(CInt(Me.txtID.Text), selectedTimelineID, If(IsNumeric(Me.txtAddToQuantities.Text), CInt(Me.txtAddToQuantities.Text), 0), CInt(Me.cbAddToBedCell.SelectedItem))
                         Else
-                            newCultivationID = addToBed.AddCultivation(CInt(Me.txtID.Text), selectedTimelineID, CInt(Me.txtAddToQuantities.Text), 1)
+                            newCultivationID = addToBed.AddCultivation(CInt(Me.txtID.Text), selectedTimelineID, If(IsNumeric(Me.txtAddToQuantities.Text), CInt(Me.txtAddToQuantities.Text), 0), 1)
                         End If
                         If newCultivationID > 0 Then
                             'Update currently selected area and/or bed
@@ -160,8 +160,8 @@ Partial Public Class frmPlantsBook
                             ' The species node and the variety node that were just used turn black
                             ' if they were gray.
                             ungrayRecursive(Me.tvPlants.Nodes(0))
+                            MsgBox("La variété a été ajoutée à la planche.", vbInformation)
                         End If
-                        MsgBox("La variété a été ajoutée à la planche.", vbInformation)
                     Else
                         MsgBox("Aucune saison en cours. Créez ou sélectionnez d'abord une saison.", vbExclamation)
                     End If
