@@ -25,7 +25,7 @@ Public Class frmRptTasks
             ' Comparing year, month and day separately ignores any time part stored in fDate.
             param = "WHERE (YEAR(fDate)=" & Now.Year & " AND MONTH(fDate)=" & Now.Month & " AND DAY(fDate)=" & Now.Day & ")"
         ElseIf rbFilterFromTo.Checked Then
-            param = "WHERE (fDate>=DateSerial(" & dtpFrom.Value.Year & ", " & dtpFrom.Value.Month & ", " & dtpFrom.Value.Day & ") AND fDate<=DateSerial(" & dtpTo.Value.Year & ", " & dtpTo.Value.Month & ", " & dtpTo.Value.Day & "))"
+            param = "WHERE (fDate>=DateSerial(" & dtpFrom.Value.Year & ", " & dtpFrom.Value.Month & ", " & dtpFrom.Value.Day & ") AND fDate<DateSerial(" & dtpTo.Value.AddDays(1).Year & ", " & dtpTo.Value.AddDays(1).Month & ", " & dtpTo.Value.AddDays(1).Day & "))"
         End If
 
 
