@@ -228,11 +228,11 @@ Public Class frmSearch
         End If
 
         'Search on asociation
-        If rbOnAssociationWithBed.Checked Then
+        If chkOnAssociation.CheckState = CheckState.Checked AndAlso rbOnAssociationWithBed.Enabled AndAlso rbOnAssociationWithBed.Checked Then
             formSender.searchEngine_associationWithBed = True
         End If
 
-        If rbOnAssociationWithPlant.Checked Then
+        If chkOnAssociation.CheckState = CheckState.Checked AndAlso rbOnAssociationWithPlant.Enabled AndAlso rbOnAssociationWithPlant.Checked Then
             formSender.searchEngine_associationWithPlant = True
         End If
 
