@@ -153,7 +153,8 @@ Public Class frmShop
         For Each row As ListViewItem In Me.lvSummary.Items
             If row.SubItems(8).Text <> "-2" Then
                 ' Alternates between ticking and unticking every row that has a supplier; because
-                ' refreshInProgress is set, these changes do not mark the list as edited.
+                ' refreshInProgress is set, the list is marked as edited here directly.
+                listEdited = True
                 If checkAllLastAction = False Then
                     row.Checked = True
                 Else
