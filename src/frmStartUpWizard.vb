@@ -145,7 +145,7 @@ Public Class frmStartUpWizard
             If res Then
                 currentGardenID = id
             Else
-                MsgBox("Erreur dans la création du plan", vbAbortRetryIgnore)
+                MsgBox("Erreur dans la création du plan", vbCritical)
                 Exit Sub
             End If
         End If
