@@ -283,10 +283,10 @@ Public Class frmTask
                 MsgBox("Impossible de supprimer ce type de tâche car il existe déjà des tâches de ce type. Supprimez d'abord ces tâches.", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
-        End If
 
-        executeQuery("Suppression d'un type de tâche", "DELETE FROM tblTasksTypes WHERE fTaskTypeID=" & cbTaskType.SelectedValue & ";", Nothing)
-        fillComboBoxWithDB(cbTaskType, "tblTasksTypes", "fTaskTypeID", "fLabel_fr", -1, "", "")
+            executeQuery("Suppression d'un type de tâche", "DELETE FROM tblTasksTypes WHERE fTaskTypeID=" & cbTaskType.SelectedValue & ";", Nothing)
+            fillComboBoxWithDB(cbTaskType, "tblTasksTypes", "fTaskTypeID", "fLabel_fr", -1, "", "")
+        End If
 
     End Sub
 
