@@ -13,7 +13,13 @@ Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Clic
     p.EndCap = Drawing2D.LineCap.ArrowAnchor
     g.DrawLine(p, 0, 0, 0, 50)
     g.DrawString("TEST 800", f, sb, 25, 25)
+    g.Dispose()
+    p.Dispose()
+    f.Dispose()
+    sb.Dispose()
+    Dim old = PictureBox1.BackgroundImage
     PictureBox1.BackgroundImage = b
+    If old IsNot Nothing Then old.Dispose()
 
 End Sub
 End Class
