@@ -201,6 +201,9 @@ Public Class frmTimeline
                     txtTimelineID.Text = newID
                     'Sauver le calendrier
                     saveTimeline()
+                Else
+                    MsgBox("Erreur dans l'ajout du calendrier", MsgBoxStyle.Critical)
+                    Exit Sub
                 End If
 
 
@@ -573,8 +576,10 @@ Public Class frmTimeline
     'Changement de méthode de semis
     Private Sub cbSeedingProcess_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbSeedingProcess.SelectedIndexChanged
         ' Changing the seeding process wipes the whole calendar, including when loadTimeline sets
-        ' the value.
+        ' the value. The current selection button is cleared as well.
         initEditTimeline()
+        unselectAllEditTimelineButtons()
+        timelineItemTypeSelected = Nothing
         setItemAvailableToUpdateTimeline()
     End Sub
     Private Sub frmTimeline_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
