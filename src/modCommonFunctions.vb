@@ -19,32 +19,36 @@ Module modCommonFunctions
         Dim fSDA As OleDbDataAdapter = New OleDbDataAdapter()
         Dim fDBDataset As DataTable = New DataTable()
 
-        fConnection.Open()
+        Try
+            fConnection.Open()
 
-        ' With no order given, the list is sorted by the text shown.
-        If pOrderBy = "" Then pOrderBy = pLabelField
+            ' With no order given, the list is sorted by the text shown.
+            If pOrderBy = "" Then pOrderBy = pLabelField
 
-        If pWhereCondition <> "" Then
-            fSDA.SelectCommand = New OleDbCommand($"SELECT {pIDField},{pLabelField} FROM {pTable} WHERE {pWhereCondition} ORDER BY {pOrderBy};", fConnection)
-        Else
-            fSDA.SelectCommand = New OleDbCommand($"SELECT {pIDField},{pLabelField} FROM {pTable} ORDER BY {pOrderBy};", fConnection)
-        End If
+            If pWhereCondition <> "" Then
+                fSDA.SelectCommand = New OleDbCommand($"SELECT {pIDField},{pLabelField} FROM {pTable} WHERE {pWhereCondition} ORDER BY {pOrderBy};", fConnection)
+            Else
+                fSDA.SelectCommand = New OleDbCommand($"SELECT {pIDField},{pLabelField} FROM {pTable} ORDER BY {pOrderBy};", fConnection)
+            End If
 
-        fSDA.Fill(fDBDataset)
+            fSDA.Fill(fDBDataset)
 
-        pComboBox.DataSource = Nothing
-        pComboBox.DataSource = fDBDataset
-        pComboBox.DisplayMember = pLabelField
-        pComboBox.ValueMember = pIDField
+            pComboBox.DataSource = Nothing
+            pComboBox.DataSource = fDBDataset
+            pComboBox.DisplayMember = pLabelField
+            pComboBox.ValueMember = pIDField
 
-        fConnection.Close()
+            fConnection.Close()
 
-        ' Runs after ValueMember is set so the ID is matched against pIDField, and while the flag
-        ' is still True so handlers ignore this change too. -1 keeps the default selection.
-        If pIDSelected <> -1 Then pComboBox.SelectedValue = pIDSelected
+            ' Runs after ValueMember is set so the ID is matched against pIDField, and while the flag
+            ' is still True so handlers ignore this change too. -1 keeps the default selection.
+            If pIDSelected <> -1 Then pComboBox.SelectedValue = pIDSelected
 
-        ' ON REACTIVE LE CONFIG COMBOBOXCHANGE
-        cbFillInProgress = False
+        Finally
+            ' ON REACTIVE LE CONFIG COMBOBOXCHANGE
+            fConnection.Close()
+            cbFillInProgress = False
+        End Try
 
     End Sub
 
@@ -169,8 +173,8 @@ Module modCommonFunctions
     Private Sub addParametersToCommand(pParameters As List(Of Object), pCommand As OleDbCommand)
 
         ' OLE DB binds parameters by position, not by name, so the list order must match the order
-        ' of the ? placeholders. A value of any type other than String, Decimal, Integer or Date
-        ' is not added, yet the counter still advances.
+        ' of the ? placeholders. A value of any type other than String, Decimal, Integer, Date,
+        ' Boolean, Double or Long is not added, yet the counter still advances.
         Dim fParamCount As Integer = 0
         For Each tParam In pParameters
             fParamCount += 1
@@ -182,6 +186,12 @@ Module modCommonFunctions
                 pCommand.Parameters.Add("p" & fParamCount, OleDbType.Integer).Value = tParam
             ElseIf TypeOf (tParam) Is Date Then
                 pCommand.Parameters.Add("p" & fParamCount, OleDbType.Date).Value = tParam
+            ElseIf TypeOf (tParam) Is Boolean Then
+                pCommand.Parameters.Add("p" & fParamCount, OleDbType.Boolean).Value = tParam
+            ElseIf TypeOf (tParam) Is Double Then
+                pCommand.Parameters.Add("p" & fParamCount, OleDbType.Double).Value = tParam
+            ElseIf TypeOf (tParam) Is Long Then
+                pCommand.Parameters.Add("p" & fParamCount, OleDbType.BigInt).Value = tParam
             End If
         Next
 
@@ -296,6 +306,7 @@ Module modCommonFunctions
         Catch ex As Exception
             ' Returns Nothing on failure, so callers must check before using the result.
             MsgBox("Error in the creation of the dataset", MsgBoxStyle.Critical)
+            fConnection.Close()
             Return Nothing
         End Try
 
@@ -406,7 +417,7 @@ Module modCommonFunctions
         Try
             ' Only a file that is no image is caught, so a missing file or a denied access still
             ' throws to the caller.
-            Using newImage As New System.IO.FileStream(fileName, System.IO.FileMode.Open)
+            Using newImage As New System.IO.FileStream(fileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
                 test = Image.FromStream(newImage)
                 isValid = True
             End Using
@@ -434,7 +445,7 @@ Module modCommonFunctions
 
             For Each deleteItem As Integer In pListOfIDs
 
-                    If lvItem.SubItems(pIDColumnNumber).Text = deleteItem Then
+                    If lvItem.SubItems.Count > pIDColumnNumber AndAlso lvItem.SubItems(pIDColumnNumber).Text = deleteItem.ToString() Then
                     ' Count is read before Remove, so 1 means this is the last item of its group.
                     ' The gray placeholder keeps the group visible. This needs every item to have
                     ' a group when addEmptyItem is set.

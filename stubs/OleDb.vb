@@ -14,7 +14,10 @@ Namespace Global.System.Data.OleDb
 
     Public Enum OleDbType
         [Integer] = 3
+        [Double] = 5
         [Date] = 7
+        [Boolean] = 11
+        BigInt = 20
         Numeric = 131
         VarChar = 200
     End Enum
