@@ -49,24 +49,31 @@ Module modStartup
         ' These fixed images have no fallback, so a missing Common file throws out of this Sub.
         bmp = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & currentCultivationImageTemplate & "/Common/book.png")
         ilPlantsTypes.Images.Add("book", bmp)
+        bmp.Dispose()
 
         bmp = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & currentCultivationImageTemplate & "/Common/folder.png")
         ilPlantsTypes.Images.Add("folder", bmp)
+        bmp.Dispose()
 
         bmp = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & currentCultivationImageTemplate & "/Common/shop.png")
         ilPlantsTypes.Images.Add("shop", bmp)
+        bmp.Dispose()
 
         bmp = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & currentCultivationImageTemplate & "/Common/plant.png")
         ilPlantsTypes.Images.Add("plant", bmp)
+        bmp.Dispose()
 
         bmp = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & currentCultivationImageTemplate & "/Common/list.png")
         ilPlantsTypes.Images.Add("list", bmp)
+        bmp.Dispose()
 
         bmp = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & currentCultivationImageTemplate & "/Common/good.png")
         ilPlantsTypes.Images.Add("good", bmp)
+        bmp.Dispose()
 
         bmp = Image.FromFile(My.Application.Info.DirectoryPath & "/Images/PlantsTypes/" & currentCultivationImageTemplate & "/Common/favorite.png")
         ilPlantsTypes.Images.Add("favorite", bmp)
+        bmp.Dispose()
 
     End Sub
 
