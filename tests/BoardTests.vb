@@ -30,6 +30,15 @@ Public Class BoardTests
             board.cbShowAssociation.SelectedIndex = 3
             board.cbAssociationPlantTypeID.SelectedValue = 2
             Assert.Equal({Color.Green, Color.Green, Color.Green}, Rows(board).Where(Function(r) r.SubItems.Count > 34).Select(Function(r) r.ForeColor).ToArray())
+
+            ' Still with no bed selected, a cultivation dragged onto the empty bed goes there
+            Application.DoEvents()
+            Dim moved = Rows(board).First(Function(r) r.SubItems.Count > 34)
+            Dim target = Rows(board).Single(Function(r) r.SubItems.Count <= 34)
+            moved.Selected = True
+            Dim onTarget = board.lvCultivations.PointToScreen(New Point(target.Bounds.X + 4, target.Bounds.Y + target.Bounds.Height \ 2))
+            Raise(board.lvCultivations, "DragDrop", New DragEventArgs(New DataObject(DataFormats.Text, "cultivation_from_lvCultivations"), 0, onTarget.X, onTarget.Y, DragDropEffects.All, DragDropEffects.Move))
+            Assert.Equal(2, getFieldValue("tblCultivations", "fCultivationID", CInt(moved.SubItems(31).Text), "fBedID"))
         End Using
         Assert.Empty(Dialogs.Shown)
     End Sub
@@ -167,6 +176,15 @@ Public Class BoardTests
         Dim newBed = CreateGardenWithBed()
         Using board As New frmBoard
             board.Show()
+            ' A grid needs whole numbers of rows and columns
+            board.cbCultivationsLayouts.SelectedValue = 3
+            board.txtLayoutRowsCount.Text = "1"
+            board.txtLayoutColCount.Text = "2,5"
+            board.butUpdateBedLayout.PerformClick()
+            Assert.Equal({"Le nombre de lignes et de colonnes doit être un nombre entier"}, Dialogs.Shown.ToArray())
+            Assert.Equal(5, getFieldValue("tblSeasonsBeds", "fBedID", BedID, "fCultivationLayoutID"))
+            Dialogs.Shown.Clear()
+
             board.cbCultivationsLayouts.SelectedValue = 1
             board.butUpdateBedLayout.PerformClick()
             Assert.Equal(1, selectedBed.LayoutID)
@@ -189,6 +207,11 @@ Public Class BoardTests
         Dim second As Integer = cultivations(1)
         Using board As New frmBoard
             board.Show()
+            ' With no row selected, the menu shows no other bed and adds to the bed shown
+            board.mnuCultivationLV_showBed.PerformClick()
+            board.mnuCultivationLV_addCultivation.PerformClick()
+            Assert.Equal(BedID, Application.OpenForms.OfType(Of frmPlantsBook).Single().cbAddToBed.SelectedValue)
+
             Dim row = Rows(board).Single(Function(r) r.SubItems(31).Text = second.ToString)
             row.Selected = True
             board.mnuCultivationLV_Copy.PerformClick()

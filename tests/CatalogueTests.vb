@@ -60,6 +60,9 @@ Public Class CatalogueTests
     <Fact>
     Public Sub AVarietyGoesFromTheCatalogueToABedAndToAList()
         CreateGardenWithBed()
+        ' A second bed sown whole, which takes no quantity
+        executeQuery("bed 2", "INSERT INTO tblBeds(fAreaID, fLabel, fBedTypeID, fLength, fWidth, fX, fY) VALUES(1, 'P2', 1, 300, 120, 0, 200);")
+        executeQuery("season bed 2", "INSERT INTO tblSeasonsBeds(fSeasonID, fBedID, fCultivationLayoutID, fPlannedOption) VALUES(" & currentSeasonID & ", 2, 4, 0);")
         Using board As New frmBoard
             board.Show()
             board.mnuPlantBook.PerformClick()
@@ -71,8 +74,14 @@ Public Class CatalogueTests
             book.cbAddToBed.SelectedValue = BedID
             book.txtAddToQuantities.Text = "12"
             book.butInsert.PerformClick()
-            Assert.Equal({"Tomate Coeur de boeuf"}, board.lvCultivations.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
-            Assert.Equal("12", board.lvCultivations.Items(0).SubItems(3).Text)
+            Dim added = board.lvCultivations.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems.Count > 34)
+            Assert.Equal({"Tomate Coeur de boeuf", "12"}, {added.Text, added.SubItems(3).Text})
+
+            ' The quantity left blank before choosing that bed
+            book.txtAddToQuantities.Text = ""
+            book.cbAddToBed.SelectedValue = 2
+            book.butInsert.PerformClick()
+            Assert.Equal(1, getRowsCount("tblCultivations", "fBedID=2"))
 
             book.rbAddToList.Checked = True
             book.cbAddToList.SelectedValue = 2
@@ -80,7 +89,7 @@ Public Class CatalogueTests
             Assert.Equal(2, board.cbLists.ComboBox.SelectedValue)
             Assert.Equal({"Tomate Coeur de boeuf"}, board.lvListContent.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
         End Using
-        Assert.Equal({"La variété a été ajoutée à la planche.", "La vaiété a été ajoutée à votre liste."}, Dialogs.Shown.ToArray())
+        Assert.Equal({"La variété a été ajoutée à la planche.", "La variété a été ajoutée à la planche.", "La vaiété a été ajoutée à votre liste."}, Dialogs.Shown.ToArray())
     End Sub
 
     <Fact>

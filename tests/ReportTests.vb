@@ -1,4 +1,5 @@
 Public Class ReportTests
+    Inherits FormTest
 
     <Fact>
     Public Sub TasksReportListsWhatIsScheduledByDay()
@@ -14,6 +15,12 @@ Public Class ReportTests
             Assert.Equal("Arrosage", grid.Rows(0).Cells("fTaskLabel").Value)
 
             report.rbFilterToday.Checked = True
+            report.butRefresh.PerformClick()
+            Assert.Equal(1, grid.Rows.Count)
+
+            ' A range that ends today takes in today's task, whatever its hour
+            report.dtpFrom.Value = Today.AddDays(-1)
+            report.dtpTo.Value = Today
             report.butRefresh.PerformClick()
             Assert.Equal(1, grid.Rows.Count)
 
@@ -60,6 +67,13 @@ Public Class ReportTests
             Assert.Equal(1, report.rptViewerShoppingList.Grid.Rows.Count)
             Assert.Equal(15, report.rptViewerShoppingList.Grid.Columns.Count)
             report.Close()
+
+            ' Unticked by the second click on check all, and saved when asked on leaving the list
+            shop.butCheckAll.PerformClick()
+            shop.butCheckAll.PerformClick()
+            Dialogs.Answer(DialogResult.Yes)
+            shop.cbFilter.SelectedIndex = 0
+            Assert.False(getFieldValue("tblPlants", "fPlantID", 1, "fInStock"))
         End Using
     End Sub
 

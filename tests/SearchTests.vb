@@ -25,6 +25,16 @@ Public Class SearchTests
             board.lvCultivations.Items(0).Selected = True
             SearchByLabel(board, "ÉMERAUDE")
             Assert.Equal({"Tomate Émeraude"}, board.lvSearchContent.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
+
+            ' Association with the selection picked, then the association box unticked
+            board.mnuSearchCriteria.PerformClick()
+            Dim search = Application.OpenForms.OfType(Of frmSearch).Last()
+            search.rbOnAssociationWithPlant.Checked = True
+            search.chkOnAssociation.Checked = False
+            search.chkOnLabel.Checked = True
+            search.txtOnLabel.Text = "ÉMERAUDE"
+            search.butOK.PerformClick()
+            Assert.Equal({"Tomate Émeraude"}, board.lvSearchContent.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
         End Using
         Assert.Empty(Dialogs.Shown)
     End Sub
