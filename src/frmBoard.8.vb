@@ -26,16 +26,16 @@ Partial Public Class frmBoard
                     ' Columns 31 to 33 are hidden ID columns. These indexes must match the order
                     ' in which the list view is filled.
                     Dim vCultivationID As Integer = CInt(lvCultivations.SelectedItems(i).SubItems(31).Text)
-                    Dim vPlantID As Integer = CInt(lvCultivations.SelectedItems(i).SubItems(32).Text)
-                    Dim vPlantTypeID As Integer = CInt(lvCultivations.SelectedItems(i).SubItems(33).Text)
+                    Dim vTimelineID As Integer = CInt(lvCultivations.SelectedItems(i).SubItems(32).Text)
+                    Dim vPlantID As Integer = CInt(lvCultivations.SelectedItems(i).SubItems(33).Text)
 
                     ' KeyState equal to exactly 8 means only Ctrl is held at drop. That passes
                     ' True to addToList and skips the redraw below. Any other combination, such as
                     ' Ctrl+Shift (12), takes the False path.
                     If e.KeyState <> 8 Then
-                        addToList(CInt(cbLists.ComboBox.SelectedValue), vCultivationID, vPlantID, vPlantTypeID, False)
+                        addToList(CInt(cbLists.ComboBox.SelectedValue), vCultivationID, vTimelineID, vPlantID, False)
                     Else
-                        addToList(CInt(cbLists.ComboBox.SelectedValue), vCultivationID, vPlantID, vPlantTypeID, True)
+                        addToList(CInt(cbLists.ComboBox.SelectedValue), vCultivationID, vTimelineID, vPlantID, True)
                     End If
                 Next
 
@@ -339,10 +339,10 @@ Partial Public Class frmBoard
         End If
 
         Dim vCultivationID As Integer = CInt(lvCultivations.SelectedItems(0).SubItems(31).Text)
-        Dim vPlantID As Integer = CInt(lvCultivations.SelectedItems(0).SubItems(32).Text)
-        Dim vPlantTypeID As Integer = CInt(lvCultivations.SelectedItems(0).SubItems(33).Text)
+        Dim vTimelineID As Integer = CInt(lvCultivations.SelectedItems(0).SubItems(32).Text)
+        Dim vPlantID As Integer = CInt(lvCultivations.SelectedItems(0).SubItems(33).Text)
 
-        addToList(1, vCultivationID, vPlantID, vPlantTypeID, False)
+        addToList(1, vCultivationID, vTimelineID, vPlantID, False)
 
         If cbLists.ComboBox.SelectedValue = 1 Then
             refreshListContentListview()
