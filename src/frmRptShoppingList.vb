@@ -12,7 +12,7 @@ Public Class frmRptShoppingList
         Dim ds As DataSet
 
         'Requête
-        ds = createDateSet(queryReport, Nothing)
+        ds = createDataSet(queryReport, Nothing)
 
         Dim rdsShoppingList As New Microsoft.Reporting.WinForms.ReportDataSource("dsRptShoppingList", ds.Tables(0))
         rptViewerShoppingList.LocalReport.DataSources.Clear()

@@ -35,7 +35,7 @@ Public Class frmRptTasks
         ' ID, so their count must match it.
         listParameters.Add(currentGardenID)
         listParameters.Add(currentGardenID)
-        ds = createDateSet("SELECT fSeasonID, fAreaID, fBedID, fDate, fStatus, fNote, fTaskLabel, fAreaLabel, fBedLabel, fPlantLabel, fSeedingProcessID " &
+        ds = createDataSet("SELECT fSeasonID, fAreaID, fBedID, fDate, fStatus, fNote, fTaskLabel, fAreaLabel, fBedLabel, fPlantLabel, fSeedingProcessID " &
                         "FROM reqRptTasks " &
                         param & ";", listParameters)
 

@@ -275,7 +275,7 @@ Module modCommonFunctions
 
     End Function
 
-    Public Function createDateSet(pQuery As String, Optional ByVal pParameters As List(Of Object) = Nothing) As DataSet
+    Public Function createDataSet(pQuery As String, Optional ByVal pParameters As List(Of Object) = Nothing) As DataSet
 
         Dim fDBDataset As DataSet = New DataSet
 

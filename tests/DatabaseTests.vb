@@ -9,11 +9,11 @@ Public Class DatabaseTests
         Dim cultivationID As Integer = newBed.AddCultivation(VarietyID, VarietyTimelineID, 10)
 
         ' reqPlanningMerged binds the one season value to each of its branches
-        Dim toDo = createDateSet("SELECT * FROM reqPlanningMerged;", New List(Of Object) From {currentSeasonID}).Tables(0)
+        Dim toDo = createDataSet("SELECT * FROM reqPlanningMerged;", New List(Of Object) From {currentSeasonID}).Tables(0)
         Assert.Equal(3, toDo.Rows.Count)
         Assert.All(toDo.Rows.Cast(Of DataRow), Sub(r) Assert.Equal(cultivationID, r("fID")))
         Assert.Equal(18, getValueFromQuery("SELECT MAX(fMaxFN) AS fMax FROM reqPlanningMerged WHERE fID=" & cultivationID & ";", "fMax", New List(Of Object) From {currentSeasonID}))
-        Assert.Equal(0, createDateSet("SELECT * FROM reqPlanningMerged;", New List(Of Object) From {currentSeasonID + 1}).Tables(0).Rows.Count)
+        Assert.Equal(0, createDataSet("SELECT * FROM reqPlanningMerged;", New List(Of Object) From {currentSeasonID + 1}).Tables(0).Rows.Count)
     End Sub
 
     <Fact>
@@ -32,7 +32,7 @@ Public Class DatabaseTests
         executeQuery("sowing", "UPDATE tblCultivations SET fCultivationStatusID=2, fSowingDate='" & CStr(sowingDate) & "' WHERE fCultivationID=" & cultivationID & ";")
 
         Assert.Equal(sowingDate, getFieldValue("tblCultivations", "fCultivationID", cultivationID, "fSowingDate"))
-        Dim schedule = createDateSet("SELECT * FROM reqScheduleMerged;", New List(Of Object) From {currentSeasonID}).Tables(0)
+        Dim schedule = createDataSet("SELECT * FROM reqScheduleMerged;", New List(Of Object) From {currentSeasonID}).Tables(0)
         Assert.Equal("#SOWING", schedule.Rows(0)("fTaskLabel"))
         Assert.Equal(sowingDate, schedule.Rows(0)("fDate"))
     End Sub
