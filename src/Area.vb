@@ -276,7 +276,7 @@ Public Class Area
 
         'Draw the beds
         For Each objBed In colBeds
-            If objBed.BedType = 1 Then
+            If objBed.BedType = bedType.Regular Then
                 ' The layout for the current season must be set before Columns and Rows are read.
                 ' Other bed types are drawn as ellipses and get no cells.
                 objBed.SetLayout(currentSeasonID, -1)
@@ -299,7 +299,7 @@ Public Class Area
             End If
 
             If objBed.ID = pSelectedBedID Then 'Then the bed is the one actually selected
-                If objBed.BedType = 1 Then
+                If objBed.BedType = bedType.Regular Then
                     rctBed = New Rectangle((objBed.X - pOffsetX) * decRatio, (objBed.Y - pOffsetY) * decRatio, objBed.Length * decRatio, objBed.Width * decRatio)
 
                     ' With a grid shown, the selected bed is only outlined in blue so the grid
@@ -326,7 +326,7 @@ Public Class Area
                 If pShowBedResizeBox Then grfDC.DrawRectangle(Pens.Gray, CInt((objBed.X - pOffsetX + objBed.Length - bedResizeBoxLength / 2) * decRatio), CInt((objBed.Y - pOffsetY + objBed.Width - bedResizeBoxLength / 2) * decRatio),
                                                           CInt(bedResizeBoxLength * decRatio), CInt(bedResizeBoxLength * decRatio))
             Else
-                If objBed.BedType = 1 Then
+                If objBed.BedType = bedType.Regular Then
                     grfDC.DrawRectangle(penBed, CInt((objBed.X - pOffsetX) * decRatio), CInt((objBed.Y - pOffsetY) * decRatio), CInt(objBed.Length * decRatio), CInt(objBed.Width * decRatio))
                 Else
                     rctBed = New Rectangle((objBed.X - pOffsetX) * decRatio, (objBed.Y - pOffsetY) * decRatio, objBed.Length * decRatio, objBed.Width * decRatio)

@@ -651,9 +651,9 @@ Public Class Bed
         Dim intLeftPosition As Integer = 0
         Dim intCultivationWidth As Integer
 
-        ' BedType 1 is drawn as a rectangle with its cells. Any other type is drawn as an ellipse
+        ' A regular bed is drawn as a rectangle with its cells. Any other type is drawn as an ellipse
         ' with the first cell's crops in one row.
-        If intBedType = 1 Then
+        If intBedType = modParam.bedType.Regular Then
             Dim intCultivationZoomRatio = 0
 
             ' Icon size, in bed units, is the smallest value over all occupied cells of two

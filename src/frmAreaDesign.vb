@@ -765,9 +765,9 @@ Public Class frmAreaDesign
             Dim offsetX As Integer = hsbArea.Value * drawingZone.Width / selectedArea.BitmapZoomRatio
             Dim offsetY As Integer = vsbArea.Value * drawingZone.Height / selectedArea.BitmapZoomRatio
 
-            ' Type 1 is drawn as a rectangle. Any other type is drawn as an ellipse inside the
+            ' A regular bed is drawn as a rectangle. Any other type is drawn as an ellipse inside the
             ' same box.
-            If pBedType = 1 Then
+            If pBedType = bedType.Regular Then
                 gDrawing.DrawRectangle(pPen, CInt((pX - offsetX) * tempZoom), CInt((pY - offsetY) * tempZoom), CInt(pLength * tempZoom), CInt(pWidth * tempZoom))
             Else
                 'Si bassin, forme elliptique
