@@ -138,11 +138,13 @@ Partial Public Class frmPlantsBook
                         Dim addToBed As New Bed(CInt(Me.cbAddToBed.SelectedValue))
                         addToBed.SetLayout(currentSeasonID)
                         Dim newCultivationID As Integer
+                        ' A hidden quantity box is not checked above, so a blank one counts as 0.
+                        Dim quantity As Integer = If(IsNumeric(Me.txtAddToQuantities.Text), CInt(Me.txtAddToQuantities.Text), 0)
                         ' When no cell is chosen, cell 1 is used.
                         If Not Me.cbAddToBedCell.SelectedItem Is Nothing Then
-                            newCultivationID = addToBed.AddCultivation(CInt(Me.txtID.Text), selectedTimelineID, If(IsNumeric(Me.txtAddToQuantities.Text), CInt(Me.txtAddToQuantities.Text), 0), CInt(Me.cbAddToBedCell.SelectedItem))
+                            newCultivationID = addToBed.AddCultivation(CInt(Me.txtID.Text), selectedTimelineID, quantity, CInt(Me.cbAddToBedCell.SelectedItem))
                         Else
-                            newCultivationID = addToBed.AddCultivation(CInt(Me.txtID.Text), selectedTimelineID, If(IsNumeric(Me.txtAddToQuantities.Text), CInt(Me.txtAddToQuantities.Text), 0), 1)
+                            newCultivationID = addToBed.AddCultivation(CInt(Me.txtID.Text), selectedTimelineID, quantity, 1)
                         End If
                         If newCultivationID > 0 Then
                             'Update currently selected area and/or bed

@@ -25,7 +25,9 @@ Public Class frmRptTasks
             ' Comparing year, month and day separately ignores any time part stored in fDate.
             param = "WHERE (YEAR(fDate)=" & Now.Year & " AND MONTH(fDate)=" & Now.Month & " AND DAY(fDate)=" & Now.Day & ")"
         ElseIf rbFilterFromTo.Checked Then
-            param = "WHERE (fDate>=DateSerial(" & dtpFrom.Value.Year & ", " & dtpFrom.Value.Month & ", " & dtpFrom.Value.Day & ") AND fDate<DateSerial(" & dtpTo.Value.AddDays(1).Year & ", " & dtpTo.Value.AddDays(1).Month & ", " & dtpTo.Value.AddDays(1).Day & "))"
+            ' Before midnight of the day after the end date, so the whole end day is taken in.
+            Dim dayAfterTo As Date = dtpTo.Value.AddDays(1)
+            param = "WHERE (fDate>=DateSerial(" & dtpFrom.Value.Year & ", " & dtpFrom.Value.Month & ", " & dtpFrom.Value.Day & ") AND fDate<DateSerial(" & dayAfterTo.Year & ", " & dayAfterTo.Month & ", " & dayAfterTo.Day & "))"
         End If
 
 

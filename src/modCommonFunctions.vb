@@ -38,8 +38,6 @@ Module modCommonFunctions
             pComboBox.DisplayMember = pLabelField
             pComboBox.ValueMember = pIDField
 
-            fConnection.Close()
-
             ' Runs after ValueMember is set so the ID is matched against pIDField, and while the flag
             ' is still True so handlers ignore this change too. -1 keeps the default selection.
             If pIDSelected <> -1 Then pComboBox.SelectedValue = pIDSelected
