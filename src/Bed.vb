@@ -146,9 +146,12 @@ Public Class Bed
                                 End If
                             Else
                                 ' On a location change, the chosen cell of the previous location
-                                ' is committed.
-                                colNewCells.Add(cellWider)
-                                intPreviousBedCellLimit += cellWider.Length
+                                ' is committed. There is none yet when the first row's location
+                                ' number is not 1.
+                                If cellWider IsNot Nothing Then
+                                    colNewCells.Add(cellWider)
+                                    intPreviousBedCellLimit += cellWider.Length
+                                End If
                                 cellWider = objNewBedCell
                                 ' objNewBedCell was built with the limit from before this location
                                 ' change, so its start moves to the end of the cell just
@@ -211,13 +214,13 @@ Public Class Bed
                                     cellHigher = objNewBedCell
                                 End If
                             Else
-                                colNewCells.Add(cellHigher)
                                 ' cellHigher is still Nothing here only when the first row's
-                                ' location number is not 1. The message reports that, and the
-                                ' limit is left unchanged.
+                                ' location number is not 1. The message reports that, and no
+                                ' cell is added.
                                 If cellHigher Is Nothing Then
                                     MsgBox("Erreur probable dans la numérotation", MsgBoxStyle.Critical)
                                 Else
+                                    colNewCells.Add(cellHigher)
                                     intPreviousBedCellLimit += cellHigher.Width
                                 End If
                                 cellHigher = objNewBedCell

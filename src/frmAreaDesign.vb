@@ -103,8 +103,8 @@ Public Class frmAreaDesign
 
             activateAreaControls()
 
-            'Select first area in list
-            cbArea.ComboBox.SelectedIndex = 0
+            'Select first area in list when no area is selected
+            If cbArea.ComboBox.SelectedIndex < 0 Then cbArea.ComboBox.SelectedIndex = 0
             fillAreaControls()
             showNote("Info", "Créez une nouvelle planche via la boite à outil. Pour modifier une planche existante, cliquez une fois dessus. Maintenez le clique pour la déplacer.")
         Else
@@ -927,7 +927,7 @@ Public Class frmAreaDesign
     Private Sub butZoomIn_Click(sender As Object, e As EventArgs) Handles butZoomIn.Click
         ' The limit is checked before multiplying, so the ratio never leaves the min/max range.
         ' Example: with an increment of 2, a ratio of 0.5 becomes 1.
-        If selectedArea.BitmapZoomRatio * areaZoomRatioIncremet <= areaMaxZoomRatio Then
+        If selectedArea IsNot Nothing AndAlso selectedArea.BitmapZoomRatio * areaZoomRatioIncremet <= areaMaxZoomRatio Then
             selectedArea.BitmapZoomRatio = selectedArea.BitmapZoomRatio * areaZoomRatioIncremet
             drawArea()
             updateZoomLabel()
@@ -936,7 +936,7 @@ Public Class frmAreaDesign
 
     Private Sub butZoomOut_Click(sender As Object, e As EventArgs) Handles butZoomOut.Click
         ' Same bound check as zooming in, applied to the division.
-        If selectedArea.BitmapZoomRatio / areaZoomRatioIncremet >= areaMinZoomRatio Then
+        If selectedArea IsNot Nothing AndAlso selectedArea.BitmapZoomRatio / areaZoomRatioIncremet >= areaMinZoomRatio Then
             selectedArea.BitmapZoomRatio = selectedArea.BitmapZoomRatio / areaZoomRatioIncremet
             drawArea()
             updateZoomLabel()

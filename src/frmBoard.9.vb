@@ -45,6 +45,8 @@ Partial Public Class frmBoard
                     Dim minDate As Date = getValueFromQuery("SELECT MIN(fDate) AS fMinDate FROM tblTasks WHERE fCultivationID=" & r.GetValue("fCultivationID") & ";", "fMinDate", Nothing)
                     'on récupère la date maximale de la culture
                     Dim maxDate As Date = getValueFromQuery("SELECT MAX(fDate) AS fMaxDate FROM tblTasks WHERE fCultivationID=" & r.GetValue("fCultivationID") & ";", "fMaxDate", Nothing)
+                    ' Harvests recorded with no weight sum to a database null, counted as 0.
+                    Dim totalWeight As Decimal = If(IsDBNull(r.GetValue("fTotalWeight")), 0, r.GetValue("fTotalWeight"))
 
                     Dim i As New ListViewItem
                     With i
@@ -53,7 +55,7 @@ Partial Public Class frmBoard
                         ' With this pattern, 1234.5 shows with a group separator and two decimals.
                         ' The separator characters follow the current culture.
                         .SubItems.Add(Format(r.GetValue("fTotalQuantity"), "###,##0.00") & " " & r.GetValue("fUnitLabel"))
-                        .SubItems.Add(Format(r.GetValue("fTotalWeight"), "###,##0.00") & " " & defaultWeightUnit)
+                        .SubItems.Add(Format(totalWeight, "###,##0.00") & " " & defaultWeightUnit)
                         .SubItems.Add(Format(minDate, "dd/MM/yyyy"))
                         .SubItems.Add(Format(maxDate, "dd/MM/yyyy"))
                         .SubItems.Add(r.GetValue("fCultivationID"))
@@ -62,7 +64,7 @@ Partial Public Class frmBoard
                     End With
                     ' The footer total adds the weight of every row, so it covers all varieties
                     ' and units on the bed for the season.
-                    tw += r.GetValue("fTotalWeight")
+                    tw += totalWeight
                 End While
                 r.Close()
                 lblTotalHarvest.Text = Format(tw, "###,##0.00") & " " & defaultWeightUnit
@@ -235,7 +237,7 @@ Partial Public Class frmBoard
             End If
             'Warn years
             i.SubItems(2).Text = "" : i.SubItems(3).Text = ""
-            If currentSeasonID > 0 Then
+            If currentSeasonID > 0 AndAlso selectedBed IsNot Nothing Then
                 Dim cy As Integer = getFieldValue("tblSeasons", "fSeasonID", currentSeasonID, "fYear")
 
                 Dim queryTotalWarning1 As String = "SELECT Count(*) AS fTotal FROM (tblCultivations INNER JOIN tblSeasons ON tblCultivations.fSeasonID = tblSeasons.fSeasonID) INNER JOIN tblPlants ON tblCultivations.fPlantID = tblPlants.fPlantID WHERE tblCultivations.fBedID=" & selectedBed.ID & " AND tblSeasons.fYear=" & cy - 1 & " AND tblPlants.fPlantTypeID=" & i.SubItems(1).Text & ";"

@@ -645,9 +645,11 @@ Public Class frmPlanning
         End If
     End Sub
 
-    Private Sub cbSeason_Click(sender As Object, e As EventArgs) Handles cbSeason.Click
-        refreshScheduledTasksListview()
-        refreshToDoListView()
+    Private Sub cbSeason_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbSeason.SelectedIndexChanged
+        If IsSelectedValueValid(cbSeason.ComboBox.SelectedValue) = True Then
+            refreshScheduledTasksListview()
+            refreshToDoListView()
+        End If
     End Sub
 
     Private Sub butReport_Click(sender As Object, e As EventArgs) Handles butReport.Click

@@ -78,4 +78,28 @@ Public Class AreaDesignTests
         Assert.Equal("Grande serre", design.cbArea.Text)
     End Sub
 
+    <Fact>
+    Public Sub TheDesignOpensOnTheBoardsAreaAndZoomsNothingWithoutOne()
+        CreateGardenWithBed()
+        executeQuery("second area", "INSERT INTO tblAreas(fAreaID, fGardenID, fAreaTypeID, fLabel, fLength, fWidth) VALUES(2, 1, 1, 'Zone B', 400, 300);")
+        Using board As New frmBoard
+            board.Show()
+            board.cbAreas.ComboBox.SelectedValue = 2
+            board.butEdit.PerformClick()
+            Dim design = Application.OpenForms.OfType(Of frmAreaDesign).Single()
+            Assert.Equal("Zone B", design.cbArea.Text)
+            Assert.Equal(2, selectedArea.ID)
+        End Using
+
+        ' A garden with no area yet
+        executeQuery("second garden", "INSERT INTO tblGardens(fGardenID, fLabel) VALUES(2, 'Verger');")
+        currentGardenID = 2
+        selectedArea = Nothing
+        Dim emptyDesign As New frmAreaDesign
+        emptyDesign.Show()
+        emptyDesign.butZoomIn.PerformClick()
+        emptyDesign.butZoomOut.PerformClick()
+        Assert.Null(selectedArea)
+    End Sub
+
 End Class

@@ -37,4 +37,24 @@ Public Class BedTests
         Assert.Equal(4, getFieldValue("tblCultivations", "fCultivationID", second, "fQuantity"))
     End Sub
 
+    <Fact>
+    Public Sub ABedInRowsKeepsItsCellsWhenItsFirstCultivationGoesBackToTheWishList()
+        For Each layoutID In {1, 2}
+            CreateGardenWithBed()
+            executeQuery("layout", "UPDATE tblSeasonsBeds SET fCultivationLayoutID=" & layoutID & ";")
+            Dim newBed As New Bed(BedID)
+            newBed.SetLayout(currentSeasonID)
+            Dim first As Integer = newBed.AddCultivation(1, 5, 1)
+            newBed.AddCultivation(1, 5, 1)
+            Using board As New frmBoard
+                board.Show()
+                board.lvCultivations.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(31).Text = CStr(first)).Selected = True
+                board.mnuCultivationLV_backLWishList.PerformClick()
+            End Using
+            Dim laidOut As New Bed(BedID)
+            laidOut.SetLayout(currentSeasonID)
+            Assert.Equal(2, laidOut.Cells.Cast(Of BedCell).Single().Number)
+        Next
+    End Sub
+
 End Class

@@ -16,6 +16,12 @@ Public Class HarvestTests
 
             Assert.Equal("2,50 kg", board.lblTotalHarvest.Text)
             Assert.Equal(Format(Today, "dd/MM/yyyy"), board.lvHarvest.Items(0).SubItems(3).Text)
+
+            ' A harvest counted in pieces with no weight leaves the total as it was
+            executeQuery("pieces", "INSERT INTO tblTasks(fTaskTypeID, fBedID, fCultivationID, fHarvestQuantity, fUnitID, fDate, fStatus) VALUES(1, 1, " & cultivationID & ", 4, 2, Now(), 1);")
+            board.refreshHarvestListview()
+            Assert.Equal(2, board.lvHarvest.Items.Count)
+            Assert.Equal("2,50 kg", board.lblTotalHarvest.Text)
         End Using
         Assert.Empty(Dialogs.Shown)
         Assert.Equal(2.5, getValueFromQuery("SELECT fTotalWeight FROM reqHarvestByCultivationID WHERE fCultivationID=" & cultivationID & ";", "fTotalWeight"))

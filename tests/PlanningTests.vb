@@ -32,6 +32,8 @@ Public Class PlanningTests
         Using planning As New frmPlanning
             planning.Show()
             planning.cbSeason.ComboBox.SelectedValue = lastSeason
+            ' Picking the season is enough to list its tasks
+            Assert.Equal(2, planning.lvTodo.Items.Count)
             planning.butRefresh.PerformClick()
             Dim sowing = planning.lvTodo.Items.Cast(Of ListViewItem).First()
             ' Fortnights 5 and 6 (March) of the indoor sowing: grey, as every other season's
